@@ -1,0 +1,14 @@
+Public Class aviso15
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        ' Zeroing Form1.tsoft15 cancels the pending close; Hide keeps this form reusable.
+        Form1.tsoft15 = 0
+        TopMost = False
+        Me.Hide()
+
+    End Sub
+End Class

@@ -5,7 +5,7 @@ Imports System.Data.OleDb
 Imports System.Management
 Imports System.Security
 Imports System.Security.Cryptography
-Imports Interop
+
 
 Public Class fichemp
 

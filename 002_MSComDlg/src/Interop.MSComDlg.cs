@@ -66,7 +66,6 @@ namespace MSComDlg
 		}
 		public void Dispose()
 		{
-			this.Finalize();
 			GC.SuppressFinalize(this);
 		}
 	}
@@ -77,6 +76,18 @@ namespace MSComDlg
 		cdlCCFullOpen = 2,
 		cdlCCPreventFullOpen = 4,
 		cdlCCHelpButton = 8
+	}
+	[Guid("083039C2-13F4-11D1-8B7E-0000F8754DA1")]
+	[CoClass(typeof(CommonDialogClass))]
+	[ComImport]
+	public interface CommonDialog : ICommonDialog, ICommonDialogEvents_Event
+	{
+	}
+	[Guid("083039C2-13F4-11D1-8B7E-0000F8754DA1")]
+	[CoClass(typeof(CommonDialog2Class))]
+	[ComImport]
+	public interface CommonDialog2 : ICommonDialog, ICommonDialogEvents_Event
+	{
 	}
 	/// <summary>
 	/// This class has the same members as CommonDialogClass but a different CLSID, and it is hidden
@@ -290,5 +301,18 @@ namespace MSComDlg
 		[MethodImpl(MethodImplOptions.InternalCall)]
 		[TypeLibFunc(TypeLibFuncFlags.FHidden), DispId(-552)]
 		void AboutBox();
+	}
+	[Guid("F9043C87-F6F2-101A-A3C9-08002B2F49FB")]
+	[InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
+	[TypeLibType(TypeLibTypeFlags.FHidden)]
+	[ComImport]
+	public interface ICommonDialogEvents
+	{
+	}
+	[ComEventInterface(typeof(ICommonDialogEvents), typeof(ICommonDialogEvents_EventProvider))]
+	[TypeLibType(TypeLibTypeFlags.FHidden)]
+	[ComVisible(false)]
+	public interface ICommonDialogEvents_Event
+	{
 	}
 }

@@ -763,10 +763,10 @@ Public Class CrearBD
         My.Settings.rut_huellas = rut.Text
 
         Dim encrypt As New encriptador
-        ' The folder c:\infodsc\configuracion must already exist. File.Open with OpenOrCreate
+        ' The folder c:\infoRENBELIX\configuracion must already exist. File.Open with OpenOrCreate
         ' creates the file but not the folder, and throws DirectoryNotFoundException if the folder
         ' is missing.
-        Dim ruta As String = "c:\infodsc\configuracion\pass.dp"
+        Dim ruta As String = "c:\infoRENBELIX\configuracion\pass.dp"
         ' The file is deleted first because FileMode.OpenOrCreate does not truncate. Writing a
         ' shorter string over an existing file would leave the old file's tail after it. If the
         ' delete throws, the error is ignored and the write below goes over the old contents.
@@ -791,7 +791,7 @@ Public Class CrearBD
         CHAO.Close()
         ' Same delete-then-write sequence as for pass.dp, this time for the server name from
         ' My.Settings.servidor.
-        ruta = "c:\infodsc\configuracion\server.dp"
+        ruta = "c:\infoRENBELIX\configuracion\server.dp"
         If (File.Exists(ruta) = True) Then
             Try
                 File.Delete(ruta)
@@ -807,7 +807,7 @@ Public Class CrearBD
         CHAO1.Write(cadena1)
         CHAO1.Close()
         ' Same sequence again, storing the shared fingerprint folder typed in the rut box.
-        ruta = "c:\infodsc\configuracion\rut_h.dp"
+        ruta = "c:\infoRENBELIX\configuracion\rut_h.dp"
         If (File.Exists(ruta) = True) Then
             Try
                 File.Delete(ruta)

@@ -508,7 +508,7 @@ Partial Public Class Form1
         Dim encriptar As New encriptador
         Dim archivo As FileStream
         Dim secconfig As StreamWriter
-        Dim in2 As String = ("c:\infodsc\configuracion\h2.dp")
+        Dim in2 As String = ("c:\infoRENBELIX\configuracion\h2.dp")
         If File.Exists(in2) Then
             Try
                 File.Delete(in2)
@@ -542,7 +542,7 @@ Partial Public Class Form1
             Dim compro1 As New encriptador
             Dim archivo As FileStream
             Dim secconfig As StreamWriter
-            Dim ind As String = ("c:\infodsc\configuracion\c_a.dp")
+            Dim ind As String = ("c:\infoRENBELIX\configuracion\c_a.dp")
 
 
             If File.Exists(ind) Then
@@ -560,7 +560,7 @@ Partial Public Class Form1
             secconfig.Close()
 
 
-            ind = ("c:\infodsc\configuracion\c_u.dp")
+            ind = ("c:\infoRENBELIX\configuracion\c_u.dp")
 
 
             If File.Exists(ind) Then

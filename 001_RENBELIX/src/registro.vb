@@ -66,7 +66,7 @@ Public Class registro
                     My.Settings.n_serie = nserie.Text
                     My.Settings.registrado = "1"
                     Dim enc As encriptador = New encriptador
-                    Dim dir As String = "c:\infodsc\configuracion\emp.dp"
+                    Dim dir As String = "c:\infoRENBELIX\configuracion\emp.dp"
                     If System.IO.File.Exists(dir) = True Then
                         Try
                             System.IO.File.Delete(dir)
@@ -82,7 +82,7 @@ Public Class registro
                     myWriter.Write(empresa)
                     myWriter.Close()
 
-                    dir = "c:\infodsc\configuracion\maq.dp"
+                    dir = "c:\infoRENBELIX\configuracion\maq.dp"
                     If System.IO.File.Exists(dir) = True Then
                         Try
                             System.IO.File.Delete(dir)
@@ -96,7 +96,7 @@ Public Class registro
                     myWriter2.Write(maquina)
                     myWriter2.Close()
 
-                    dir = "c:\infodsc\configuracion\n_s.dp"
+                    dir = "c:\infoRENBELIX\configuracion\n_s.dp"
                     If System.IO.File.Exists(dir) = True Then
                         Try
                             System.IO.File.Delete(dir)
@@ -110,7 +110,7 @@ Public Class registro
                     myWriter3.Write(serie)
                     myWriter3.Close()
 
-                    dir = "c:\infodsc\configuracion\reg.dp"
+                    dir = "c:\infoRENBELIX\configuracion\reg.dp"
                     If System.IO.File.Exists(dir) = True Then
                         Try
                             System.IO.File.Delete(dir)
@@ -168,7 +168,7 @@ Public Class registro
                 Dim enc As encriptador = New encriptador
                 ' The trial writes f_p, pru, emp, ema and maq. It leaves reg.dp and n_s.dp
                 ' untouched.
-                Dim dir As String = "c:\infodsc\configuracion\f_p.dp"
+                Dim dir As String = "c:\infoRENBELIX\configuracion\f_p.dp"
                 If System.IO.File.Exists(dir) = True Then
                     Try
                         System.IO.File.Delete(dir)
@@ -182,7 +182,7 @@ Public Class registro
                 myWriter.Write(date_prueba)
                 myWriter.Close()
 
-                dir = "c:\infodsc\configuracion\pru.dp"
+                dir = "c:\infoRENBELIX\configuracion\pru.dp"
                 If System.IO.File.Exists(dir) = True Then
                     Try
                         System.IO.File.Delete(dir)
@@ -196,7 +196,7 @@ Public Class registro
                 myWriter2.Write(prueba)
                 myWriter2.Close()
 
-                dir = "c:\infodsc\configuracion\emp.dp"
+                dir = "c:\infoRENBELIX\configuracion\emp.dp"
                 If System.IO.File.Exists(dir) = True Then
                     Try
                         System.IO.File.Delete(dir)
@@ -210,7 +210,7 @@ Public Class registro
                 myWriter3.Write(empresa)
                 myWriter3.Close()
 
-                dir = "c:\infodsc\configuracion\ema.dp"
+                dir = "c:\infoRENBELIX\configuracion\ema.dp"
                 If System.IO.File.Exists(dir) = True Then
                     Try
                         System.IO.File.Delete(dir)
@@ -224,7 +224,7 @@ Public Class registro
                 myWriter4.Write(correo)
                 myWriter4.Close()
 
-                dir = "c:\infodsc\configuracion\maq.dp"
+                dir = "c:\infoRENBELIX\configuracion\maq.dp"
                 If System.IO.File.Exists(dir) = True Then
                     Try
                         System.IO.File.Delete(dir)

@@ -1,0 +1,3 @@
+Public Class Actualizacion
+
+End Class

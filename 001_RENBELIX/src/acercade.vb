@@ -1,0 +1,3 @@
+Public Class acercade
+
+End Class

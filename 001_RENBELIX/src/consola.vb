@@ -1,0 +1,3 @@
+Public Class consola
+
+End Class

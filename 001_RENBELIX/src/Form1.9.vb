@@ -117,7 +117,7 @@ Partial Public Class Form1
     Private Sub anotar_fichaje(ByVal x As Integer, ByVal soft As String)
 
         ' In this state nothing is written: no DF toggle and no record.
-        If tipo = "Comprobando" Then
+        If tipo = "Comprobacion" Then
 
         Else
             'Extraemos la fecha donde realizamos el fichaje

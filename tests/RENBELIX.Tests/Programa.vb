@@ -1,0 +1,133 @@
+Imports System.Reflection
+Imports System.Threading
+Imports MySql.Data.MySqlClient
+
+''' <summary>
+''' Runs the program's own code as the program runs it: on one UI thread (the default form
+''' instances of My.Forms belong to the thread that made them), in a working folder of its own
+''' (its c:\... paths are plain file names there), with the modal dialogs it opens answered by the
+''' test: a message box is closed and its text kept in Mensajes, a form is handed to the answer
+''' that the test queued for it (or closed).
+''' </summary>
+Public Module Programa
+
+    Public ReadOnly Raiz As String = Path.GetFullPath(Path.Combine(Path.GetDirectoryName(GetType(Programa).Assembly.Location), "..", "..", "..", "..", ".."))
+    Public Const ClaveBD As String = "renbelix"
+    Public ReadOnly Mensajes As New List(Of String)
+    Private ReadOnly respuestas As New Dictionary(Of String, Queue(Of Action(Of Form)))
+    Private ReadOnly trabajos As New Concurrent.BlockingCollection(Of Action)
+    Private hilo As Thread
+    Private vigia As System.Windows.Forms.Timer
+
+    ''' <summary>A new empty working folder, made the current one.</summary>
+    Public Function NuevaCarpeta() As String
+        Dim carpeta As String = Path.Combine(Path.GetTempPath(), "renbelix-" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(carpeta)
+        Directory.SetCurrentDirectory(carpeta)
+        Return carpeta
+    End Function
+
+    ''' <summary>Runs accion on the UI thread and waits for it; its exception comes back here.</summary>
+    Public Sub EnUI(ByVal accion As Action)
+        SyncLock trabajos
+            If hilo Is Nothing Then
+                hilo = New Thread(AddressOf Bucle)
+                hilo.SetApartmentState(ApartmentState.STA)
+                hilo.IsBackground = True
+                hilo.Start()
+            End If
+        End SyncLock
+        Dim fallo As Exception = Nothing
+        Dim hecho As New ManualResetEventSlim
+        trabajos.Add(Sub()
+                         Try
+                             accion()
+                         Catch ex As Exception
+                             fallo = ex
+                         End Try
+                         hecho.Set()
+                     End Sub)
+        If Not hecho.Wait(180000) Then Throw New TimeoutException("UI")
+        If fallo IsNot Nothing Then Throw New Exception(fallo.ToString(), fallo)
+    End Sub
+
+    Private Sub Bucle()
+        vigia = New System.Windows.Forms.Timer With {.Interval = 150}
+        AddHandler vigia.Tick, AddressOf Vigilar
+        vigia.Start()
+        For Each trabajo In trabajos.GetConsumingEnumerable()
+            trabajo()
+        Next
+    End Sub
+
+    ''' <summary>The next time a modal form of that name shows, respuesta gets it.</summary>
+    Public Sub AlAbrir(ByVal nombre As String, ByVal respuesta As Action(Of Form))
+        SyncLock respuestas
+            If Not respuestas.ContainsKey(nombre) Then respuestas(nombre) = New Queue(Of Action(Of Form))
+            respuestas(nombre).Enqueue(respuesta)
+        End SyncLock
+    End Sub
+
+    Private Sub Vigilar(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Not f.Visible OrElse Not f.Modal Then Continue For
+            Dim respuesta As Action(Of Form) = Nothing
+            SyncLock respuestas
+                If respuestas.ContainsKey(f.Name) AndAlso respuestas(f.Name).Count > 0 Then respuesta = respuestas(f.Name).Dequeue()
+            End SyncLock
+            If respuesta IsNot Nothing Then
+                respuesta(f)
+            Else
+                Dim texto = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                SyncLock Mensajes
+                    Mensajes.Add(If(texto Is Nothing, "form:" & f.Name, CStr(texto.GetValue(f))))
+                End SyncLock
+                f.Close()
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Clicks a button or menu item through its own Click event, as a user does.</summary>
+    Public Sub Pulsar(ByVal control As Object)
+        control.GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Calls a member of the program that is not public (a handler or a sub of Form1).</summary>
+    Public Function Llamar(ByVal objeto As Object, ByVal nombre As String, ParamArray args As Object()) As Object
+        Return objeto.GetType().GetMethod(nombre, BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static).Invoke(objeto, args)
+    End Function
+
+    ''' <summary>Runs a scenario of Escenarios in a child process, for code that ends with End.</summary>
+    Public Function EnHijo(ByVal escenario As String, ByVal carpeta As String) As Integer
+        Dim info As New ProcessStartInfo("mono", """" & GetType(Programa).Assembly.Location & """ " & escenario)
+        info.WorkingDirectory = carpeta
+        info.UseShellExecute = False
+        info.EnvironmentVariables("PATH") = Path.Combine(Raiz, "stubs", "bin") & ":" & Environment.GetEnvironmentVariable("PATH")
+        info.EnvironmentVariables("HOME") = carpeta
+        Using p = Process.Start(info)
+            If Not p.WaitForExit(240000) Then p.Kill()
+            Return p.ExitCode
+        End Using
+    End Function
+
+    ''' <summary>Entry of the child process: runs the scenario named in args(0).</summary>
+    Public Function Main(ByVal args As String()) As Integer
+        Dim m = GetType(Escenarios).GetMethod(args(0))
+        EnUI(Sub() m.Invoke(Nothing, Nothing))
+        Return 0
+    End Function
+
+    Public Function Consulta(ByVal sql As String, ParamArray valores As Object()) As DataTable
+        Using con As New MySqlConnection("server=localhost;uid=root;password=" & ClaveBD)
+            con.Open()
+            Dim cmd As New MySqlCommand(sql, con)
+            For i = 0 To valores.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, valores(i))
+            Next
+            Dim tabla As New DataTable
+            tabla.Load(cmd.ExecuteReader())
+            Return tabla
+        End Using
+    End Function
+
+End Module

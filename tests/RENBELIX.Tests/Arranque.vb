@@ -19,7 +19,7 @@ Public Class Escenarios
                                c.pass.Text = ClaveBD
                                Pulsar(c.Button1)
                            End Sub)
-        My.MyProject.Forms.Form1.Show()
+        Global.RENBELIX.My.MyProject.Forms.Form1.Show()
     End Sub
 
 End Class
@@ -43,7 +43,7 @@ Public Class Arranque
         Carpeta = NuevaCarpeta()
         SalidaPrimerArranque = EnHijo("PrimerArranque", Carpeta)
         EnUI(Sub()
-                 My.MyProject.Forms.Form1.Show()
+                 Global.RENBELIX.My.MyProject.Forms.Form1.Show()
              End Sub)
     End Sub
 End Class

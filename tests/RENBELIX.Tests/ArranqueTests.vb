@@ -13,7 +13,7 @@ Public Class ArranqueTests
     Public Sub RegistroCalculaMaquinaYSerieDelDisco()
         Dim maquina As String = "", serie As String = ""
         EnUI(Sub()
-                 Dim f = My.MyProject.Forms
+                 Dim f = Global.RENBELIX.My.MyProject.Forms
                  f.registro.Show()
                  maquina = f.registro.nmaquina.Text
                  serie = f.registro.Label9.Text
@@ -26,7 +26,7 @@ Public Class ArranqueTests
 
     <Fact>
     Public Sub PrimerArranqueCreaLaBaseYReiniciaPorElStandIn()
-        Assert.Equal(0, arranque.SalidaPrimerArranque)
+        Assert.NotEqual(SinEnd, arranque.SalidaPrimerArranque)
         Assert.Contains("shutdown.exe -r -f -t 00", File.ReadAllText(Path.Combine(arranque.Carpeta, "stub-calls.log")))
         Assert.True(File.Exists(Path.Combine(arranque.Carpeta, "c:\infoRENBELIX\configuracion\pass.dp")))
         Assert.Equal(1, Consulta("SELECT 1 FROM information_schema.schemata WHERE schema_name = 'renbelix'").Rows.Count)
@@ -35,7 +35,7 @@ Public Class ArranqueTests
     <Fact>
     Public Sub SegundoArranqueConectaYMuestraLaVersion()
         Dim estado As String = ""
-        EnUI(Sub() estado = My.MyProject.Forms.Form1.checkbd.Text)
+        EnUI(Sub() estado = Global.RENBELIX.My.MyProject.Forms.Form1.checkbd.Text)
         Assert.Equal("Base Datos version 1.18 - Ok", estado)
     End Sub
 

@@ -11,7 +11,7 @@ Imports MySql.Data.MySqlClient
 ''' </summary>
 Public Module Programa
 
-    Public ReadOnly Raiz As String = Path.GetFullPath(Path.Combine(Path.GetDirectoryName(GetType(Programa).Assembly.Location), "..", "..", "..", "..", ".."))
+    Public ReadOnly Raiz As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", ".."))
     Public Const ClaveBD As String = "renbelix"
     Public ReadOnly Mensajes As New List(Of String)
     Private ReadOnly respuestas As New Dictionary(Of String, Queue(Of Action(Of Form)))
@@ -76,7 +76,7 @@ Public Module Programa
                 If respuestas.ContainsKey(f.Name) AndAlso respuestas(f.Name).Count > 0 Then respuesta = respuestas(f.Name).Dequeue()
             End SyncLock
             If respuesta IsNot Nothing Then
-                respuesta(f)
+                f.BeginInvoke(respuesta, f)
             Else
                 Dim texto = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                 SyncLock Mensajes
@@ -99,22 +99,30 @@ Public Module Programa
 
     ''' <summary>Runs a scenario of Escenarios in a child process, for code that ends with End.</summary>
     Public Function EnHijo(ByVal escenario As String, ByVal carpeta As String) As Integer
-        Dim info As New ProcessStartInfo("mono", """" & GetType(Programa).Assembly.Location & """ " & escenario)
+        Dim info As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "RENBELIX.Tests.exe") & """ " & escenario)
         info.WorkingDirectory = carpeta
         info.UseShellExecute = False
+        info.RedirectStandardError = True
         info.EnvironmentVariables("PATH") = Path.Combine(Raiz, "stubs", "bin") & ":" & Environment.GetEnvironmentVariable("PATH")
         info.EnvironmentVariables("HOME") = carpeta
         Using p = Process.Start(info)
+            File.WriteAllText(Path.Combine(carpeta, "hijo.log"), p.StandardError.ReadToEnd())
             If Not p.WaitForExit(240000) Then p.Kill()
             Return p.ExitCode
         End Using
     End Function
 
+    ''' <summary>
+    ''' Value the child process returns when its scenario came back instead of ending the
+    ''' program (End exits with 0, or with mono's 255 when a form's finalizer fails at exit).
+    ''' </summary>
+    Public Const SinEnd As Integer = 3
+
     ''' <summary>Entry of the child process: runs the scenario named in args(0).</summary>
     Public Function Main(ByVal args As String()) As Integer
         Dim m = GetType(Escenarios).GetMethod(args(0))
         EnUI(Sub() m.Invoke(Nothing, Nothing))
-        Return 0
+        Return SinEnd
     End Function
 
     Public Function Consulta(ByVal sql As String, ParamArray valores As Object()) As DataTable

@@ -83,6 +83,9 @@ Public Module Programa
                     Mensajes.Add(If(texto Is Nothing, "form:" & f.Name, CStr(texto.GetValue(f))))
                 End SyncLock
                 f.Close()
+                ' mono's finalizer of a closed message box lays out its owner from the
+                ' finalizer thread and may crash the process: it is not left to run.
+                If texto IsNot Nothing Then GC.SuppressFinalize(f)
             End If
         Next
     End Sub

@@ -10,7 +10,6 @@ exe="$top/001_RENBELIX/src/bin/Debug/net48/RENBELIX.exe"
 mkdir -p "$top/work"
 cd "$top/work"
 export PATH="$top/stubs/bin:$PATH"
-export MONO_GC_PARAMS="${MONO_GC_PARAMS:-nursery-size=512m}"
 export RENBELIX_FINGER="${RENBELIX_FINGER:-$top/work/finger.txt}"
 if [ -n "$DISPLAY" ]; then
   exec mono "$exe" "$@"

@@ -13,11 +13,6 @@ Public Module Programa
 
     Public ReadOnly Raiz As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", ".."))
     Public Const ClaveBD As String = "renbelix"
-    ''' <summary>
-    ''' A nursery large enough that no collection runs during a test: mono's finalizers of
-    ''' WinForms buffers and owned forms crash the process when they run (README).
-    ''' </summary>
-    Public Const MonoGC As String = "nursery-size=512m"
     Public ReadOnly Mensajes As New List(Of String)
     Private ReadOnly respuestas As New Dictionary(Of String, Queue(Of Action(Of Form)))
     Private ReadOnly trabajos As New Concurrent.BlockingCollection(Of Action)
@@ -88,9 +83,6 @@ Public Module Programa
                     Mensajes.Add(If(texto Is Nothing, "form:" & f.Name, CStr(texto.GetValue(f))))
                 End SyncLock
                 f.Close()
-                ' mono's finalizer of a closed message box lays out its owner from the
-                ' finalizer thread and may crash the process: it is not left to run.
-                If texto IsNot Nothing Then GC.SuppressFinalize(f)
             End If
         Next
     End Sub
@@ -113,7 +105,6 @@ Public Module Programa
         info.RedirectStandardError = True
         info.EnvironmentVariables("PATH") = Path.Combine(Raiz, "stubs", "bin") & ":" & Environment.GetEnvironmentVariable("PATH")
         info.EnvironmentVariables("HOME") = carpeta
-        info.EnvironmentVariables("MONO_GC_PARAMS") = MonoGC
         Using p = Process.Start(info)
             File.WriteAllText(Path.Combine(carpeta, "hijo.log"), p.StandardError.ReadToEnd())
             If Not p.WaitForExit(240000) Then p.Kill()

@@ -16,6 +16,7 @@ Public Module Programa
     Public ReadOnly Mensajes As New List(Of String)
     Private ReadOnly respuestas As New Dictionary(Of String, Queue(Of Action(Of Form)))
     Private ReadOnly trabajos As New Concurrent.BlockingCollection(Of Action)
+    Private ReadOnly contestando As New HashSet(Of Form)
     Private hilo As Thread
     Private vigia As System.Windows.Forms.Timer
 
@@ -68,23 +69,34 @@ Public Module Programa
         End SyncLock
     End Sub
 
+    ''' <summary>
+    ''' Answers the newest modal form only (the ones under it wait for it to close), and leaves
+    ''' alone a form whose answer is still running.
+    ''' </summary>
     Private Sub Vigilar(ByVal sender As Object, ByVal e As EventArgs)
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If Not f.Visible OrElse Not f.Modal Then Continue For
-            Dim respuesta As Action(Of Form) = Nothing
-            SyncLock respuestas
-                If respuestas.ContainsKey(f.Name) AndAlso respuestas(f.Name).Count > 0 Then respuesta = respuestas(f.Name).Dequeue()
+        Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal)
+        If f Is Nothing OrElse contestando.Contains(f) Then Return
+        Dim respuesta As Action(Of Form) = Nothing
+        SyncLock respuestas
+            If respuestas.ContainsKey(f.Name) AndAlso respuestas(f.Name).Count > 0 Then respuesta = respuestas(f.Name).Dequeue()
+        End SyncLock
+        Console.Error.WriteLine("dialogo: " & f.Name & If(respuesta Is Nothing, " (cerrado)", ""))
+        If respuesta IsNot Nothing Then
+            contestando.Add(f)
+            f.BeginInvoke(Sub()
+                              Try
+                                  respuesta(f)
+                              Finally
+                                  contestando.Remove(f)
+                              End Try
+                          End Sub)
+        Else
+            Dim texto = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+            SyncLock Mensajes
+                Mensajes.Add(If(texto Is Nothing, "form:" & f.Name, CStr(texto.GetValue(f))))
             End SyncLock
-            If respuesta IsNot Nothing Then
-                f.BeginInvoke(respuesta, f)
-            Else
-                Dim texto = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                SyncLock Mensajes
-                    Mensajes.Add(If(texto Is Nothing, "form:" & f.Name, CStr(texto.GetValue(f))))
-                End SyncLock
-                f.Close()
-            End If
-        Next
+            f.Close()
+        End If
     End Sub
 
     ''' <summary>Clicks a button or menu item through its own Click event, as a user does.</summary>

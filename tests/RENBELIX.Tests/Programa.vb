@@ -80,7 +80,6 @@ Public Module Programa
         SyncLock respuestas
             If respuestas.ContainsKey(f.Name) AndAlso respuestas(f.Name).Count > 0 Then respuesta = respuestas(f.Name).Dequeue()
         End SyncLock
-        Console.Error.WriteLine("dialogo: " & f.Name & If(respuesta Is Nothing, " (cerrado)", ""))
         If respuesta IsNot Nothing Then
             contestando.Add(f)
             f.BeginInvoke(Sub()
@@ -94,6 +93,7 @@ Public Module Programa
             Dim texto = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             SyncLock Mensajes
                 Mensajes.Add(If(texto Is Nothing, "form:" & f.Name, CStr(texto.GetValue(f))))
+                Console.Error.WriteLine("cerrado: " & Mensajes.Last)
             End SyncLock
             f.Close()
         End If
@@ -115,7 +115,7 @@ Public Module Programa
         info.WorkingDirectory = carpeta
         info.UseShellExecute = False
         info.RedirectStandardError = True
-        info.EnvironmentVariables("PATH") = Path.Combine(Raiz, "stubs", "bin") & ":" & Environment.GetEnvironmentVariable("PATH")
+        info.EnvironmentVariables("PATH") = Path.Combine(Raiz, "stubs", "cmd") & ":" & Environment.GetEnvironmentVariable("PATH")
         info.EnvironmentVariables("HOME") = carpeta
         Using p = Process.Start(info)
             File.WriteAllText(Path.Combine(carpeta, "hijo.log"), p.StandardError.ReadToEnd())

@@ -1,9 +1,10 @@
 Imports RENBELIX
 
 ''' <summary>
-''' Scenarios that end the process with End: run in a child process by Programa.EnHijo.
+''' Scenarios that end the process with End: run in a child process by Programa.EnHijo. Each
+''' test file adds its own in a Partial piece.
 ''' </summary>
-Public Class Escenarios
+Partial Public Class Escenarios
 
     ''' <summary>First start on a new machine: trial taken, CrearBD creates the database and restarts.</summary>
     Public Shared Sub PrimerArranque()

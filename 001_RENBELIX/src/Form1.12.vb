@@ -207,7 +207,7 @@ Partial Public Class Form1
 
             ' The fingerprint file is removed only after the database drop has succeeded, since an
             ' exception there stops the handler first.
-            Kill("c:\infoRENBELIX\DSChubc.fdb")
+            Kill(ruta_huellas.Text & "DSChubc.fdb")
 
 
             Select Case idioma
@@ -472,6 +472,7 @@ Partial Public Class Form1
         Application.DoEvents()
 
         accion.Text = "Inicio Sesion"
+        tipo = "Fichaje"
         Dim id As String
         Dim puntos As String
 

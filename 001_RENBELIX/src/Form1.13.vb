@@ -471,7 +471,7 @@ Partial Public Class Form1
         fichtotal.ShowDialog()
     End Sub
 
-    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
 
     End Sub
     Private Sub Button3_Click_1()
@@ -526,6 +526,58 @@ Partial Public Class Form1
             iniciar_bar()
         Else
         End If
+    End Sub
+
+    Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
+        My.Settings.desa_ctrl_alt_sup = CStr(CInt(CheckBox2.CheckState))
+        My.Settings.Save()
+        Dim encriptar As New encriptador
+        Dim archivo As FileStream
+        Dim secconfig As StreamWriter
+        Dim in2 As String = ("c:\infoRENBELIX\configuracion\des_cas.dp")
+        If File.Exists(in2) Then
+            Try
+                File.Delete(in2)
+            Catch ex As Exception
+            End Try
+        End If
+        Dim codigoencriptado As String
+        codigoencriptado = encriptar.EncriptarCadena(My.Settings.desa_ctrl_alt_sup)
+        archivo = File.Open(in2, FileMode.OpenOrCreate, FileAccess.Write)
+        secconfig = New IO.StreamWriter(archivo)
+
+        secconfig.Write(codigoencriptado)
+        secconfig.Close()
+    End Sub
+
+    Private Sub CheckBox3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox3.CheckedChanged
+        My.Settings.servicio = CStr(CInt(CheckBox3.CheckState))
+        My.Settings.Save()
+        Dim encriptar As New encriptador
+        Dim archivo As FileStream
+        Dim secconfig As StreamWriter
+        Dim in2 As String = ("c:\infoRENBELIX\configuracion\ser.dp")
+        If File.Exists(in2) Then
+            Try
+                File.Delete(in2)
+            Catch ex As Exception
+            End Try
+        End If
+        Dim codigoencriptado As String
+        codigoencriptado = encriptar.EncriptarCadena(My.Settings.servicio)
+        archivo = File.Open(in2, FileMode.OpenOrCreate, FileAccess.Write)
+        secconfig = New IO.StreamWriter(archivo)
+
+        secconfig.Write(codigoencriptado)
+        secconfig.Close()
+    End Sub
+
+    ''' <summary>
+    ''' The update panel shows when revisar_Actualizacion finds a newer version; a click shows
+    ''' what it put in Actualizacion.
+    ''' </summary>
+    Private Sub P_Act_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles P_Act.Click
+        Actualizacion.ShowDialog()
     End Sub
 
     Private Sub ConfiguracionToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConfiguracionToolStripMenuItem1.Click
@@ -650,7 +702,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ToolStripSplitButton1_ButtonClick( _
-         ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripSplitButton1.ButtonClick
+         ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripSplitButton1.ButtonClick, VerConsolaToolStripMenuItem.Click
         Dim codigo As String = Nothing
         Dim hora As String
 

@@ -384,6 +384,7 @@ Partial Public Class Form1
                         Label14.Text = Trim(singleprog.MainWindowTitle.ToString)
 
                     Else
+                        singleprog.Kill()
                         vent1.Visible = False
                         C1.Visible = False
                         ci1.Visible = False
@@ -433,7 +434,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub Timer6_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Timer6_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer6.Tick
 
     End Sub
 
@@ -458,6 +459,32 @@ Partial Public Class Form1
                 ci4.Visible = False
                 aviso4.TopMost = False
                 aviso4.Hide()
+
+            Next singleprog
+        Catch
+        End Try
+    End Sub
+
+    Private Sub C5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C5.Click
+
+        Try
+            Dim listaprocesos() As Process
+            Dim singleprog As Process
+
+            listaprocesos = Process.GetProcessesByName(np5.Text)
+            For Each singleprog In listaprocesos
+
+
+                accion.Text = "Fin programa " & np5.Text & " manual"
+                anotar_fichaje(textcompro.Text, accion.Text)
+
+                singleprog.Kill()
+                vent5.Visible = False
+                C5.Visible = False
+                tsoft5 = 0
+                ci5.Visible = False
+                aviso5.TopMost = False
+                aviso5.Hide()
 
             Next singleprog
         Catch

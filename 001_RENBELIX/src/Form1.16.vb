@@ -434,6 +434,22 @@ Partial Public Class Form1
         Catch
         End Try
     End Sub
+    Private Sub C3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C3.Click
+        Try
+            For Each pr As Process In Process.GetProcessesByName(np3.Text)
+                accion.Text = "Fin programa " & np3.Text & " manual"
+                anotar_fichaje(CInt(textcompro.Text), accion.Text)
+                pr.Kill()
+                vent3.Visible = False
+                C3.Visible = False
+                tsoft3 = 0
+                ci3.Visible = False
+                aviso3.TopMost = False
+                aviso3.Hide()
+            Next
+        Catch
+        End Try
+    End Sub
     ''' <summary>
     ''' This is the per-program clock for slot 2. tsoft2 counts ticks against a limit of tp2 minutes
     ''' times 60.
@@ -567,6 +583,119 @@ Partial Public Class Form1
             ci3.Visible = False
             aviso3.TopMost = False
             aviso3.Hide()
+
+        End If
+    End Sub
+
+    Private Sub Timer10_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer10.Tick
+        Dim vn As Boolean = False
+        Try
+            For Each pr As Process In Process.GetProcessesByName(np4.Text)
+
+                Application.DoEvents()
+                Try
+
+                    If tsoft4 < Int(tp4.Text) * 60 Then
+
+                        vn = True
+                        vent4.Visible = True
+                        vent4.Text = Mid(soft4.Text, 1, 20)
+                        tsoft4 = tsoft4 + 1
+                        ci4.Text = (Int(tp4.Text) * 60) - tsoft4
+                        If Int(ci4.Text) = 50 Then
+                            aviso4.TopMost = True
+                            aviso4.Show()
+                            aviso4.prog.Text = soft4.Text
+                            aviso4.seg.Text = ci4.Text
+                            Beep()
+                        End If
+                        If Int(ci4.Text) < 50 Then
+                            aviso4.prog.Text = soft4.Text
+                            aviso4.seg.Text = ci4.Text
+                        End If
+                        Label14.Text = Trim(pr.MainWindowTitle.ToString)
+                    Else
+                        pr.Kill()
+                        vent4.Visible = False
+                        C4.Visible = False
+                        ci4.Visible = False
+                        tsoft4 = 0
+                        aviso4.TopMost = False
+                        aviso4.Hide()
+                        accion.Text = "Fin programa " & np4.Text & " exceso de tiempo"
+                        anotar_fichaje(CInt(textcompro.Text), accion.Text)
+                    End If
+                Catch
+                End Try
+                Application.DoEvents()
+            Next
+
+        Catch
+        End Try
+        If vn = False Then
+
+            vent4.Visible = False
+            C4.Visible = False
+            tsoft4 = 0
+            ci4.Visible = False
+            aviso4.TopMost = False
+            aviso4.Hide()
+
+        End If
+    End Sub
+    Private Sub Timer11_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer11.Tick
+        Dim vn As Boolean = False
+        Try
+            For Each pr As Process In Process.GetProcessesByName(np5.Text)
+
+                Application.DoEvents()
+                Try
+
+                    If tsoft5 < Int(tp5.Text) * 60 Then
+
+                        vn = True
+                        vent5.Visible = True
+                        vent5.Text = Mid(soft5.Text, 1, 20)
+                        tsoft5 = tsoft5 + 1
+                        ci5.Text = (Int(tp5.Text) * 60) - tsoft5
+                        If Int(ci5.Text) = 50 Then
+                            aviso5.TopMost = True
+                            aviso5.Show()
+                            aviso5.prog.Text = soft5.Text
+                            aviso5.seg.Text = ci5.Text
+                            Beep()
+                        End If
+                        If Int(ci5.Text) < 50 Then
+                            aviso5.prog.Text = soft5.Text
+                            aviso5.seg.Text = ci5.Text
+                        End If
+                        Label14.Text = Trim(pr.MainWindowTitle.ToString)
+                    Else
+                        pr.Kill()
+                        vent5.Visible = False
+                        C5.Visible = False
+                        ci5.Visible = False
+                        tsoft5 = 0
+                        aviso5.TopMost = False
+                        aviso5.Hide()
+                        accion.Text = "Fin programa " & np5.Text & " exceso de tiempo"
+                        anotar_fichaje(CInt(textcompro.Text), accion.Text)
+                    End If
+                Catch
+                End Try
+                Application.DoEvents()
+            Next
+
+        Catch
+        End Try
+        If vn = False Then
+
+            vent5.Visible = False
+            C5.Visible = False
+            tsoft5 = 0
+            ci5.Visible = False
+            aviso5.TopMost = False
+            aviso5.Hide()
 
         End If
     End Sub

@@ -8,6 +8,240 @@ Imports System.Management
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
+    Private Sub Timer12_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer12.Tick
+        Dim aver As Boolean = False
+
+        Try
+            Dim proceso12() As Process = Process.GetProcessesByName(np6.Text)
+
+            For Each elproceso12 As Process In proceso12
+
+                Application.DoEvents()
+                Try
+
+                    If tsoft6 < (Int(tp6.Text) * 60) Then
+
+                        aver = True
+
+                        vent6.Visible = True
+                        vent6.Text = Mid(soft6.Text, 1, 20)
+
+                        tsoft6 = tsoft6 + 1
+
+                        ci6.Text = (Int(tp6.Text) * 60) - tsoft6
+
+                        If Int(ci6.Text) = 50 Then
+
+                            aviso6.TopMost = True
+                            aviso6.Show()
+                            aviso6.prog.Text = soft6.Text
+                            aviso6.seg.Text = ci6.Text
+                            Beep()
+
+                        End If
+
+                        If Int(ci6.Text) < 50 Then
+
+                            aviso6.prog.Text = soft6.Text
+                            aviso6.seg.Text = ci6.Text
+
+                        End If
+
+                        Label14.Text = Trim(elproceso12.MainWindowTitle.ToString)
+                    Else
+
+                        elproceso12.Kill()
+                        vent6.Visible = False
+                        c6.Visible = False
+                        ci6.Visible = False
+                        tsoft6 = 0
+                        aviso6.TopMost = False
+                        aviso6.Hide()
+
+                        accion.Text = "Fin programa " & "" & np6.Text & "" & " exceso de tiempo"
+                        anotar_fichaje(textcompro.Text, accion.Text)
+
+                    End If
+
+                Catch
+
+                End Try
+
+                Application.DoEvents()
+            Next
+
+        Catch
+
+        End Try
+
+        If aver = False Then
+            vent6.Visible = False
+            c6.Visible = False
+            tsoft6 = 0
+            ci6.Visible = False
+
+            aviso6.TopMost = False
+            aviso6.Hide()
+        End If
+
+    End Sub
+
+    Private Sub Timer13_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer13.Tick
+        Dim aver As Boolean = False
+
+        Try
+            Dim proceso13() As Process = Process.GetProcessesByName(np7.Text)
+
+            For Each elproceso13 As Process In proceso13
+
+                Application.DoEvents()
+                Try
+
+                    If tsoft7 < (Int(tp7.Text) * 60) Then
+
+                        aver = True
+
+                        vent7.Visible = True
+                        vent7.Text = Mid(soft7.Text, 1, 20)
+
+                        tsoft7 = tsoft7 + 1
+
+                        ci7.Text = (Int(tp7.Text) * 60) - tsoft7
+
+                        If Int(ci7.Text) = 50 Then
+
+                            aviso7.TopMost = True
+                            aviso7.Show()
+                            aviso7.prog.Text = soft7.Text
+                            aviso7.seg.Text = ci7.Text
+                            Beep()
+
+                        End If
+
+                        If Int(ci7.Text) < 50 Then
+
+                            aviso7.prog.Text = soft7.Text
+                            aviso7.seg.Text = ci7.Text
+
+                        End If
+
+                        Label14.Text = Trim(elproceso13.MainWindowTitle.ToString)
+                    Else
+
+                        elproceso13.Kill()
+                        vent7.Visible = False
+                        c7.Visible = False
+                        ci7.Visible = False
+                        tsoft7 = 0
+                        aviso7.TopMost = False
+                        aviso7.Hide()
+
+                        accion.Text = "Fin programa " & "" & np7.Text & "" & " exceso de tiempo"
+                        anotar_fichaje(textcompro.Text, accion.Text)
+
+                    End If
+
+                Catch
+
+                End Try
+
+                Application.DoEvents()
+            Next
+
+        Catch
+
+        End Try
+
+        If aver = False Then
+            vent7.Visible = False
+            c7.Visible = False
+            tsoft7 = 0
+            ci7.Visible = False
+
+            aviso7.TopMost = False
+            aviso7.Hide()
+        End If
+
+    End Sub
+
+    Private Sub Timer14_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer14.Tick
+        Dim aver As Boolean = False
+
+        Try
+            Dim proceso14() As Process = Process.GetProcessesByName(np8.Text)
+
+            For Each elproceso14 As Process In proceso14
+
+                Application.DoEvents()
+                Try
+
+                    If tsoft8 < (Int(tp8.Text) * 60) Then
+
+                        aver = True
+
+                        vent8.Visible = True
+                        vent8.Text = Mid(soft8.Text, 1, 20)
+
+                        tsoft8 = tsoft8 + 1
+
+                        ci8.Text = (Int(tp8.Text) * 60) - tsoft8
+
+                        If Int(ci8.Text) = 50 Then
+
+                            aviso8.TopMost = True
+                            aviso8.Show()
+                            aviso8.prog.Text = soft8.Text
+                            aviso8.seg.Text = ci8.Text
+                            Beep()
+
+                        End If
+
+                        If Int(ci8.Text) < 50 Then
+
+                            aviso8.prog.Text = soft8.Text
+                            aviso8.seg.Text = ci8.Text
+
+                        End If
+
+                        Label14.Text = Trim(elproceso14.MainWindowTitle.ToString)
+                    Else
+
+                        elproceso14.Kill()
+                        vent8.Visible = False
+                        c8.Visible = False
+                        ci8.Visible = False
+                        tsoft8 = 0
+                        aviso8.TopMost = False
+                        aviso8.Hide()
+
+                        accion.Text = "Fin programa " & "" & np8.Text & "" & " exceso de tiempo"
+                        anotar_fichaje(textcompro.Text, accion.Text)
+
+                    End If
+
+                Catch
+
+                End Try
+
+                Application.DoEvents()
+            Next
+
+        Catch
+
+        End Try
+
+        If aver = False Then
+            vent8.Visible = False
+            c8.Visible = False
+            tsoft8 = 0
+            ci8.Visible = False
+
+            aviso8.TopMost = False
+            aviso8.Hide()
+        End If
+
+    End Sub
+
     Private Sub Timer15_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer15.Tick
         Dim aver As Boolean = False
 

@@ -359,6 +359,7 @@ Partial Public Class Form1
         ' checks run. When regipru is "1", everything up to no_mas is skipped, including the
         ' machine, serial and registration dialogs. Any other regipru jumps to otro.
         comprobar_prueba()
+        comprobaridioma()
         If regi = "1" Then
         ElseIf regipru = "1" Then 'no hizo la prueba
             GoTo no_mas

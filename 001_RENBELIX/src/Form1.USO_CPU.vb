@@ -8,7 +8,9 @@ Partial Public Class Form1
     Private Function USO_CPU() As Integer
         If contador_cpu Is Nothing Then
             contador_cpu = New PerformanceCounter("Processor", "% Processor Time", "_Total")
+            ' The first reading is always 0 and one taken right after it is not a rate yet.
             contador_cpu.NextValue()
+            Threading.Thread.Sleep(500)
         End If
         Return Math.Max(0, Math.Min(100, CInt(contador_cpu.NextValue())))
     End Function

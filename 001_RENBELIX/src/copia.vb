@@ -4,10 +4,10 @@ Public Class copia
         SaveFileDialog1.FileName = "RENBELIX_" & Format(Now, "yyyy-MM-dd") & ".sql"
         If SaveFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
 
-        ' mysqldump logs in as Form1 does (root, with the stored server and password) and writes
+        ' mysqldump logs in as Form1 does (root over TCP, with the stored server and password) and writes
         ' the RENBELIX database to the chosen file.
         Dim info As New ProcessStartInfo("mysqldump")
-        info.Arguments = "--host=""" & My.Settings.servidor & """ --user=root --password=""" & My.Settings.password &
+        info.Arguments = "--host=""" & My.Settings.servidor & """ --protocol=tcp --user=root --password=""" & My.Settings.password &
             """ --result-file=""" & SaveFileDialog1.FileName & """ RENBELIX"
         info.UseShellExecute = False
         info.CreateNoWindow = True

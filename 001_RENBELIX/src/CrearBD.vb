@@ -411,6 +411,12 @@ Public Class CrearBD
         mysqlTempo.CommandType = CommandType.Text
         mysqlTempo.Connection = conec
         mysqlTempo.ExecuteNonQuery()
+        ssql = "ALTER TABLE `RENBELIX`.`fichajes` ADD COLUMN `ES` varchar(40) NULL DEFAULT NULL;"
+        mysqlTempo = New MySqlCommand
+        mysqlTempo.CommandText = ssql
+        mysqlTempo.CommandType = CommandType.Text
+        mysqlTempo.Connection = conec
+        mysqlTempo.ExecuteNonQuery()
         ssql = "CREATE TABLE `RENBELIX`.`Horarios` (" & _
    "  `id` int(11) NULL AUTO_INCREMENT," & _
    "  PRIMARY KEY (`id`)" & _

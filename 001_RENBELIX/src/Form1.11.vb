@@ -547,7 +547,7 @@ Partial Public Class Form1
                     Dim adapter As MySqlDataAdapter
                     Dim ds As DataSet
 
-                    adapter = New MySqlDataAdapter(objcmd)
+                    adapter = New MySqlDataAdapter(objcmd.CommandText, DBCon2)
 
                     ds = New DataSet
 

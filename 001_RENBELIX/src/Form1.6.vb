@@ -595,6 +595,12 @@ no_mas:
                     comando.CommandType = CommandType.Text
                     comando.Connection = DBCon
                     result = comando.ExecuteNonQuery()
+                    sSql = "ALTER TABLE `RENBELIX`.`fichajes` ADD COLUMN `ES` varchar(40) NULL DEFAULT NULL;"
+                    comando = New MySqlCommand
+                    comando.CommandText = sSql
+                    comando.CommandType = CommandType.Text
+                    comando.Connection = DBCon
+                    result = comando.ExecuteNonQuery()
 
                     bdnec = "1.17"
                     UPDATE_CONFIGURACION(versionbd, 4)

@@ -614,6 +614,8 @@ Partial Public Class Form1
         cmd4.Parameters.AddWithValue("@id", CStr(id))
         cmd4.CommandType = CommandType.Text
         cmd4.Connection = DBCon
+        DBCon.Close()
+        DBCon.Open()
         cmd4.ExecuteNonQuery()
         H = Nothing
 

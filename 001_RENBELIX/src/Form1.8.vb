@@ -338,7 +338,7 @@ Partial Public Class Form1
         End Try
 
         While rlogin.Read()
-            altausuario.seccionalta.Items.Add(rlogin("seccion"))
+            altausuario.seccionalta.Items.Add(rlogin("id") & " - " & rlogin("seccion"))
 
         End While
 

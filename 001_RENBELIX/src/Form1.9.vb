@@ -209,7 +209,7 @@ Partial Public Class Form1
                 End If
                 DBCon.Open()
                 comand1 = New MySqlCommand
-                comand1.CommandText = "INSERT INTO fichajes(codusuario,usuario, fecha,hora,accion) values(@codusuario,@usuario,@fecha,@hora,@accion)"
+                comand1.CommandText = "INSERT INTO fichajes(codusuario,usuario, fecha,hora,accion,es) values(@codusuario,@usuario,@fecha,@hora,@accion,@es)"
                 comand1.Parameters.AddWithValue("@codusuario", x)
                 ' The stored name is whatever textcompro2 holds when this runs, so it must already
                 ' show the identified user.
@@ -218,6 +218,7 @@ Partial Public Class Form1
                 comand1.Parameters.AddWithValue("@hora", CStr(HoraFichaje))
                 ' A Nothing soft is stored as an empty accion.
                 comand1.Parameters.AddWithValue("@accion", If(soft, ""))
+                comand1.Parameters.AddWithValue("@es", tipos)
                 comand1.CommandType = CommandType.Text
                 comand1.Connection = DBCon
                 comand1.ExecuteNonQuery()

@@ -112,6 +112,8 @@ Public Class listusu
             com.Parameters.AddWithValue("@id", cod.Text)
             com.CommandType = CommandType.Text
             com.Connection = Form1.DBCon
+            Form1.DBCon.Close()
+            Form1.DBCon.Open()
             ' The fingerprint store entry below is removed whatever row count the DELETE reports,
             ' including 0.
             Dim RowsAffected As Integer = com.ExecuteNonQuery()

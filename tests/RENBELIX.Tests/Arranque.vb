@@ -44,6 +44,9 @@ Public Class Arranque
         Carpeta = NuevaCarpeta()
         SalidaPrimerArranque = EnHijo("PrimerArranque", Carpeta)
         EnUI(Sub()
+                 ' The test process keeps its settings between runs: this start begins from the
+                 ' defaults and the files of the working folder, as the program on a new machine.
+                 Global.RENBELIX.My.MySettings.Default.Reset()
                  Global.RENBELIX.My.MyProject.Forms.Form1.Show()
              End Sub)
     End Sub

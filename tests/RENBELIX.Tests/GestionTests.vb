@@ -16,7 +16,10 @@ Public Class GestionTests
         End Get
     End Property
 
-    ''' <summary>Opens a dialog from a menu of Form1 (taken on the UI thread: My.Forms is per thread) and runs accion on it; accion's failure comes back here.</summary>
+    ''' <summary>
+    ''' Opens a dialog from a menu of Form1 (taken on the UI thread: My.Forms is per thread) and
+    ''' runs accion on it; accion's failure comes back here.
+    ''' </summary>
     Friend Shared Sub Dialogo(ByVal menu As Func(Of ToolStripMenuItem), ByVal nombre As String, ByVal accion As Action(Of Form))
         Dim fallo As Exception = Nothing
         AlAbrir(nombre, Sub(fm)
@@ -52,15 +55,23 @@ Public Class GestionTests
         Return CStr(Consulta(sql, v).Rows(0)(0))
     End Function
 
+    Friend Shared Function Fila(ByVal sql As String, ParamArray v As Object()) As String()
+        Return Consulta(sql, v).Rows(0).ItemArray.Select(Function(x) CStr(x)).ToArray()
+    End Function
+
+    Friend Shared Function Siguiente(ByVal tabla As String) As Integer
+        Return CInt(Valor("SELECT IFNULL(MAX(id),0)+1 FROM renbelix." & tabla))
+    End Function
+
     ''' <summary>Departamentos > Departamentos: a new department with the proposed code.</summary>
     Friend Shared Function NuevoDepartamento(ByVal desc As String) As Integer
         Dim cod As Integer
         Dialogo(Function() F.Form1.DepartametosToolStripMenuItem, "departamentos", Sub(fm)
-                                                                            Dim d = DirectCast(fm, departamentos)
-                                                                            cod = CInt(d.coddepartamento.Text)
-                                                                            d.descdepartamento.Text = desc
-                                                                            Pulsar(d.Button1)
-                                                                        End Sub)
+            Dim d = DirectCast(fm, departamentos)
+            cod = CInt(d.coddepartamento.Text)
+            d.descdepartamento.Text = desc
+            Pulsar(d.Button1)
+        End Sub)
         Return cod
     End Function
 
@@ -68,17 +79,17 @@ Public Class GestionTests
     Friend Shared Function NuevaSeccion(ByVal dep As Integer, ByVal desc As String) As Integer
         Dim cod As Integer
         Dialogo(Function() F.Form1.SeccionesToolStripMenuItem, "secciones", Sub(fm)
-                                                                     Dim s = DirectCast(fm, secciones)
-                                                                     s.depsec.SelectedIndex = dep
-                                                                     cod = CInt(s.codseccion.Text)
-                                                                     s.descseccion.Text = desc
-                                                                     Pulsar(s.Button1)
-                                                                 End Sub)
+            Dim s = DirectCast(fm, secciones)
+            s.depsec.SelectedIndex = dep
+            cod = CInt(s.codseccion.Text)
+            s.descseccion.Text = desc
+            Pulsar(s.Button1)
+        End Sub)
         Return cod
     End Function
 
     ''' <summary>Usuarios > Nuevo usuario: fills altausuario, takes the finger (dedo) and saves; returns the proposed code.</summary>
-    Friend Shared Function NuevoUsuario(ByVal nombre As String, ByVal dep As Integer, ByVal seccion As String, ByVal horario As Integer, ByVal dedo As String, Optional ByVal admin As Boolean = False) As Integer
+    Friend Shared Function NuevoUsuario(ByVal nombre As String, ByVal dep As Integer, ByVal seccion As String, ByVal horario As Integer, ByVal dedo As String) As Integer
         ' A user deleted by another test leaves the counter past MAX(id)+1, the code that ultid
         ' proposes and the finger is taken for; a server restart puts it back there.
         Consulta("ALTER TABLE renbelix.usuarios AUTO_INCREMENT = 1")
@@ -87,18 +98,17 @@ Public Class GestionTests
         File.WriteAllText(archivo, dedo)
         Environment.SetEnvironmentVariable("RENBELIX_FINGER", archivo)
         Dialogo(Function() F.Form1.AltaDeUsuarioToolStripMenuItem, "altausuario", Sub(fm)
-                                                                           Dim a = DirectCast(fm, altausuario)
-                                                                           cod = CInt(a.codalta.Text)
-                                                                           a.nombrealta.Text = nombre
-                                                                           a.departamentoALTA.SelectedIndex = dep
-                                                                           Dim i = a.seccionalta.FindStringExact(seccion)
-                                                                           If i >= 0 Then a.seccionalta.SelectedIndex = i
-                                                                           a.horarioALTA.SelectedIndex = horario
-                                                                           a.CheckBox1.Checked = True
-                                                                           a.CheckBox2.Checked = admin
-                                                                           Pulsar(a.Button1)
-                                                                           Pulsar(a.Button2)
-                                                                       End Sub)
+            Dim a = DirectCast(fm, altausuario)
+            cod = CInt(a.codalta.Text)
+            a.nombrealta.Text = nombre
+            a.departamentoALTA.SelectedIndex = dep
+            Dim i = a.seccionalta.FindStringExact(seccion)
+            If i >= 0 Then a.seccionalta.SelectedIndex = i
+            a.horarioALTA.SelectedIndex = horario
+            a.CheckBox1.Checked = True
+            Pulsar(a.Button1)
+            Pulsar(a.Button2)
+        End Sub)
         Environment.SetEnvironmentVariable("RENBELIX_FINGER", Nothing)
         File.Delete(archivo)
         Return cod
@@ -109,114 +119,99 @@ Public Class GestionTests
         Dim dep = NuevoDepartamento("Almacen " & Now.Ticks)
         Dim sec = NuevaSeccion(dep, "Carga")
         Dim vistos As New List(Of String)
-        Dim abierto As Boolean
-        ' The form as Form1 fills it, before anything is chosen.
+        ' The form as Form1 fills it; saving waits for the finger step (Label13).
         Dialogo(Function() F.Form1.AltaDeUsuarioToolStripMenuItem, "altausuario", Sub(fm)
-                                                                           Dim a = DirectCast(fm, altausuario)
-                                                                           vistos.Add(a.faltaalta.Text)
-                                                                           vistos.Add(CStr(a.seccionalta.Items(0)))
-                                                                           vistos.Add(CStr(a.departamentoALTA.Items(dep)))
-                                                                           vistos.Add(CStr(a.horarioALTA.SelectedItem))
-                                                                           abierto = a.Button2.Enabled
-                                                                           Pulsar(a.Button3)
-                                                                       End Sub)
-        Assert.Equal({Format(Now.Date, "yyyy-MM-dd"), "Escoja Departamento Primero", Valor("SELECT descripcion FROM renbelix.departamentos WHERE id=@p0", dep), "1"}, vistos)
-        Assert.False(abierto)
+            Dim a = DirectCast(fm, altausuario)
+            vistos.AddRange({a.faltaalta.Text, CStr(a.seccionalta.Items(0)), CStr(a.departamentoALTA.Items(dep)), CStr(a.horarioALTA.SelectedItem), CStr(a.Button2.Enabled)})
+            Pulsar(a.Button3)
+        End Sub)
+        Assert.Equal({Format(Now.Date, "yyyy-MM-dd"), "Escoja Departamento Primero", Valor("SELECT descripcion FROM renbelix.departamentos WHERE id=@p0", dep), "1", "False"}, vistos)
 
-        Dim siguiente = CInt(Valor("SELECT IFNULL(MAX(id),0)+1 FROM renbelix.usuarios"))
+        Dim nuevo = Siguiente("usuarios")
         Dim cod = NuevoUsuario("Marta", dep, sec & " - Carga", 1, "dedo-marta-" & Guid.NewGuid.ToString)
-        Assert.Equal(siguiente, cod)
-        Dim fila = Consulta("SELECT nombre, departamento, seccion, horario, activo, df FROM renbelix.usuarios WHERE id=@p0", cod).Rows(0)
-        Assert.Equal({"Marta", CStr(dep), CStr(sec), "1", "1", "f"}, fila.ItemArray.Select(Function(x) CStr(x)))
+        Assert.Equal(nuevo, cod)
+        Assert.Equal({"Marta", CStr(dep), CStr(sec), "1", "1", "f"}, Fila("SELECT nombre, departamento, seccion, horario, activo, df FROM renbelix.usuarios WHERE id=@p0", cod))
 
         ' An empty name and no section chosen: Guardaralta stores what the form holds.
         cod = NuevoUsuario("", dep, "", 1, "dedo-vacio-" & Guid.NewGuid.ToString)
-        fila = Consulta("SELECT nombre, seccion FROM renbelix.usuarios WHERE id=@p0", cod).Rows(0)
-        Assert.Equal({"", "Escoja"}, fila.ItemArray.Select(Function(x) CStr(x)))
+        Assert.Equal({"", "Escoja"}, Fila("SELECT nombre, seccion FROM renbelix.usuarios WHERE id=@p0", cod))
     End Sub
 
     <Fact>
     Public Sub ListaDeUsuariosModificaExportaYBorra()
-        Dim dep = NuevoDepartamento("Taller " & Now.Ticks)
-        Dim sec = NuevaSeccion(dep, "Montaje")
-        Dim cod = NuevoUsuario("Pedro", dep, sec & " - Montaje", 1, "dedo-pedro-" & Guid.NewGuid.ToString)
+        Dim cod = NuevoUsuario("Pedro", 0, "", 1, "dedo-pedro-" & Guid.NewGuid.ToString)
         Dim csv As String = Nothing
-        Dim huellas As Integer
-        Dim avisos = AvisosDe(Sub()
-                                Dialogo(Function() F.Form1.ListadoDeUsuariosToolStripMenuItem, "listusu", Sub(fm)
-                                    Dim l = DirectCast(fm, listusu)
-                                    Dim fila = l.DataGrid1.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(0).Value) = cod).Index
-                                    Llamar(l, "DataGrid1_CellClick1", l.DataGrid1, New DataGridViewCellEventArgs(0, fila))
-                                    Assert.Equal("Pedro", l.nombre.Text)
-                                    Assert.False(l.nombre.Enabled)
-                                    Pulsar(l.modi)
-                                    l.nombre.Text = "Pedro Luis"
-                                    l.departamento.SelectedIndex = dep
-                                    l.seccion.SelectedIndex = sec
-                                    l.horario.SelectedIndex = 1
-                                    Pulsar(l.guar)
-                                    Pulsar(l.Button5)
-                                    csv = Exportado()
-                                    Assert.Equal(l.DataGrid1.RowCount + 1, File.ReadAllLines(csv).Length)
-                                    huellas = NSDK.NSDK_GetNumDB()
-                                    AlAbrir("", Sub(m) m.DialogResult = DialogResult.Yes)
-                                    Pulsar(l.modi)
-                                    Pulsar(l.Button2)
-                                    Assert.Equal(huellas - 1, NSDK.NSDK_GetNumDB())
-                                    Assert.DoesNotContain(l.DataGrid1.Rows.Cast(Of DataGridViewRow), Function(r) CInt(r.Cells(0).Value) = cod)
-                                End Sub)
-                            End Sub)
+        Dim avisos = AvisosDe(Sub() Dialogo(Function() F.Form1.ListadoDeUsuariosToolStripMenuItem, "listusu", Sub(fm)
+            Dim l = DirectCast(fm, listusu)
+            Dim r = l.DataGrid1.Rows.Cast(Of DataGridViewRow).First(Function(x) CInt(x.Cells(0).Value) = cod).Index
+            Llamar(l, "DataGrid1_CellClick1", l.DataGrid1, New DataGridViewCellEventArgs(0, r))
+            Assert.Equal("Pedro", l.nombre.Text)
+            Assert.False(l.nombre.Enabled)
+            Pulsar(l.modi)
+            l.nombre.Text = "Pedro Luis"
+            l.telefono.Text = "600111222"
+            Pulsar(l.guar)
+            Pulsar(l.Button5)
+            csv = Exportado()
+            Assert.Equal(l.DataGrid1.RowCount + 1, File.ReadAllLines(csv).Length)
+            Dim huellas = NSDK.NSDK_GetNumDB()
+            AlAbrir("", Sub(m) m.DialogResult = DialogResult.Yes)
+            Pulsar(l.modi)
+            Pulsar(l.Button2)
+            Assert.Equal(huellas - 1, NSDK.NSDK_GetNumDB())
+            Assert.DoesNotContain(l.DataGrid1.Rows.Cast(Of DataGridViewRow), Function(x) CInt(x.Cells(0).Value) = cod)
+        End Sub))
         Consulta("ALTER TABLE renbelix.usuarios AUTO_INCREMENT = 1")
-        Assert.Contains(File.ReadAllLines(csv), Function(x) x.StartsWith(cod & ";Pedro Luis;"))
+        Assert.Contains(File.ReadAllLines(csv), Function(x) x.StartsWith(cod & ";Pedro Luis;;600111222;"))
         Assert.Contains("Eliminado", avisos)
         Assert.Equal(0, Consulta("SELECT id FROM renbelix.usuarios WHERE id=@p0", cod).Rows.Count)
     End Sub
 
     <Fact>
     Public Sub DepartamentoYSeccionSeCreanYSeEditan()
-        Dim siguiente = CInt(Valor("SELECT IFNULL(MAX(id),0)+1 FROM renbelix.departamentos"))
+        Dim dep = Siguiente("departamentos")
         Dim desc = "Compras " & Now.Ticks
         Dim avisos = AvisosDe(Sub() Dialogo(Function() F.Form1.DepartametosToolStripMenuItem, "departamentos", Sub(fm)
             Dim d = DirectCast(fm, departamentos)
-            Assert.Equal(CStr(siguiente), d.coddepartamento.Text)
+            Assert.Equal(CStr(dep), d.coddepartamento.Text)
             Pulsar(d.Button1)
             d.descdepartamento.Text = desc
             Pulsar(d.Button1)
-            Dim fila = d.DataGrid2.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells(0).Value) = siguiente).Index
-            Llamar(d, "DataGrid2_CellContentDoubleClick", d.DataGrid2, New DataGridViewCellEventArgs(0, fila))
+            Dim r = d.DataGrid2.Rows.Cast(Of DataGridViewRow).Single(Function(x) CInt(x.Cells(0).Value) = dep).Index
+            Llamar(d, "DataGrid2_CellContentDoubleClick", d.DataGrid2, New DataGridViewCellEventArgs(0, r))
             Assert.Equal(desc, d.descdepartamenton.Text)
             d.descdepartamenton.Text = ""
             Pulsar(d.guardep)
             d.descdepartamenton.Text = desc & " y Ventas"
             Pulsar(d.guardep)
         End Sub))
-        Assert.Equal(desc & " y Ventas", Valor("SELECT descripcion FROM renbelix.departamentos WHERE id=@p0", siguiente))
+        Assert.Equal(desc & " y Ventas", Valor("SELECT descripcion FROM renbelix.departamentos WHERE id=@p0", dep))
 
-        Dim secid = CInt(Valor("SELECT IFNULL(MAX(id),0)+1 FROM renbelix.secciones"))
+        Dim sec = Siguiente("secciones")
         avisos.AddRange(AvisosDe(Sub() Dialogo(Function() F.Form1.SeccionesToolStripMenuItem, "secciones", Sub(fm)
             Dim s = DirectCast(fm, secciones)
-            Assert.Equal(CStr(secid), s.codseccion.Text)
+            Assert.Equal(CStr(sec), s.codseccion.Text)
             s.descseccion.Text = "Caja"
             Pulsar(s.Button1)
-            s.depsec.SelectedIndex = siguiente
+            s.depsec.SelectedIndex = dep
             s.descseccion.Text = ""
             Pulsar(s.Button1)
             s.descseccion.Text = "Caja"
             Pulsar(s.Button1)
-            Assert.Equal({CStr(secid)}, s.DataGrid3.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)))
+            Assert.Equal({CStr(sec)}, s.DataGrid3.Rows.Cast(Of DataGridViewRow).Select(Function(x) CStr(x.Cells(0).Value)))
             Llamar(s, "DataGrid3_CellContentDoubleClick", s.DataGrid3, New DataGridViewCellEventArgs(0, 0))
-            Assert.Equal(siguiente, s.depsecn.SelectedIndex)
+            Assert.Equal(dep, s.depsecn.SelectedIndex)
             s.descseccionn.Text = "Caja central"
             Pulsar(s.guarsec)
         End Sub)))
         Assert.Equal({"Introduzca Descripdion del Departamento, por favor", "Introduzca Descripdion del Departamento, por favor",
                       "Seleccione Departamento, por favor", "Introduzca Descripccion de la Seccion, por favor"}, avisos)
-        Assert.Equal({CStr(siguiente), "Caja central"}, Consulta("SELECT ndepartamento, seccion FROM renbelix.secciones WHERE id=@p0", secid).Rows(0).ItemArray.Select(Function(x) CStr(x)))
+        Assert.Equal({CStr(dep), "Caja central"}, Fila("SELECT ndepartamento, seccion FROM renbelix.secciones WHERE id=@p0", sec))
     End Sub
 
     <Fact>
     Public Sub HorarioSeCreaSeLeeYSeActualiza()
-        Dim id = CInt(Valor("SELECT IFNULL(MAX(id),0)+1 FROM renbelix.horarios"))
+        Dim id = Siguiente("horarios")
         Dim avisos = AvisosDe(Sub() Dialogo(Function() F.Form1.NuevoHorarioToolStripMenuItem, "Nhorario", Sub(fm)
             Dim n = DirectCast(fm, Nhorario)
             Assert.Equal(CStr(id), n.Numnhorario.Text)
@@ -232,21 +227,20 @@ Public Class GestionTests
             Pulsar(n.Button1)
         End Sub))
         Assert.Equal({"Hora Erronea", " Error , hora salida anterior a hora de entrada", "Nuevo horario guardado"}, avisos)
-        Assert.Equal({"09:00", "14:00", "16:00", "19:00", "1", "0"}, Consulta("SELECT lhe1, lhs1, lhe2, lhs2, ll, ml FROM renbelix.horarios WHERE id=@p0", id).Rows(0).ItemArray.Select(Function(x) CStr(x)))
+        Assert.Equal({"09:00", "14:00", "16:00", "19:00", "1", "0"}, Fila("SELECT lhe1, lhs1, lhe2, lhs2, ll, ml FROM renbelix.horarios WHERE id=@p0", id))
 
         avisos = AvisosDe(Sub() Dialogo(Function() F.Form1.ListadoDeHorariosToolStripMenuItem, "listhorarios", Sub(fm)
             Dim h = DirectCast(fm, listhorarios)
             Pulsar(h.Button5)
             h.snhorario.SelectedIndex = id
             Pulsar(h.Button5)
-            Assert.Equal({"09:00", "19:00"}, {h.hentr1_0.Text, h.hsal2_0.Text})
-            Assert.True(h.labo_0.Checked)
+            Assert.Equal({"09:00", "19:00", "True"}, {h.hentr1_0.Text, h.hsal2_0.Text, CStr(h.labo_0.Checked)})
             h.hsal2_0.Text = "2000"
             h.labo_1.Checked = True
             Pulsar(h.Button2)
         End Sub))
         Assert.Equal({"Por favor seleccione horario", "Cambios Guardados"}, avisos)
-        Assert.Equal({"20:00", "1"}, Consulta("SELECT lhs2, ml FROM renbelix.horarios WHERE id=@p0", id).Rows(0).ItemArray.Select(Function(x) CStr(x)))
+        Assert.Equal({"20:00", "1"}, Fila("SELECT lhs2, ml FROM renbelix.horarios WHERE id=@p0", id))
     End Sub
 
 End Class

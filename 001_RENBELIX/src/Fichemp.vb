@@ -6,7 +6,6 @@ Imports System.Management
 Imports System.Security
 Imports System.Security.Cryptography
 
-
 Public Class fichemp
 
     Private Sub fechalistados1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles fechalistadosemp1.Click

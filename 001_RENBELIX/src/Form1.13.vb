@@ -528,48 +528,33 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
-        My.Settings.desa_ctrl_alt_sup = CStr(CInt(CheckBox2.CheckState))
-        My.Settings.Save()
-        Dim encriptar As New encriptador
-        Dim archivo As FileStream
-        Dim secconfig As StreamWriter
-        Dim in2 As String = ("c:\infoRENBELIX\configuracion\des_cas.dp")
-        If File.Exists(in2) Then
+    ''' <summary>
+    ''' Writes a setting, encrypted, as the one line of its .dp file in the folder that Form1_Load
+    ''' reads, deleting the old file first as CheckBox1_CheckedChanged does for h2.dp.
+    ''' </summary>
+    Friend Sub guardar_dp(ByVal archivo As String, ByVal valor As String)
+        Dim ruta As String = "c:\infoRENBELIX\configuracion\" & archivo
+        If File.Exists(ruta) Then
             Try
-                File.Delete(in2)
+                File.Delete(ruta)
             Catch ex As Exception
             End Try
         End If
-        Dim codigoencriptado As String
-        codigoencriptado = encriptar.EncriptarCadena(My.Settings.desa_ctrl_alt_sup)
-        archivo = File.Open(in2, FileMode.OpenOrCreate, FileAccess.Write)
-        secconfig = New IO.StreamWriter(archivo)
-
-        secconfig.Write(codigoencriptado)
+        Dim secconfig As New StreamWriter(File.Open(ruta, FileMode.OpenOrCreate, FileAccess.Write))
+        secconfig.Write(New encriptador().EncriptarCadena(valor))
         secconfig.Close()
+    End Sub
+
+    Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
+        My.Settings.desa_ctrl_alt_sup = CStr(CInt(CheckBox2.CheckState))
+        My.Settings.Save()
+        guardar_dp("des_cas.dp", My.Settings.desa_ctrl_alt_sup)
     End Sub
 
     Private Sub CheckBox3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox3.CheckedChanged
         My.Settings.servicio = CStr(CInt(CheckBox3.CheckState))
         My.Settings.Save()
-        Dim encriptar As New encriptador
-        Dim archivo As FileStream
-        Dim secconfig As StreamWriter
-        Dim in2 As String = ("c:\infoRENBELIX\configuracion\ser.dp")
-        If File.Exists(in2) Then
-            Try
-                File.Delete(in2)
-            Catch ex As Exception
-            End Try
-        End If
-        Dim codigoencriptado As String
-        codigoencriptado = encriptar.EncriptarCadena(My.Settings.servicio)
-        archivo = File.Open(in2, FileMode.OpenOrCreate, FileAccess.Write)
-        secconfig = New IO.StreamWriter(archivo)
-
-        secconfig.Write(codigoencriptado)
-        secconfig.Close()
+        guardar_dp("ser.dp", My.Settings.servicio)
     End Sub
 
     ''' <summary>

@@ -141,6 +141,9 @@ Public Class AdministracionTests
             Assert.Equal("1.18b", Consulta("SELECT valor FROM RENBELIX.CONFIGURACION WHERE id = 4").Rows(0)(0))
         Finally
             Consulta("UPDATE RENBELIX.CONFIGURACION SET valor = @p0 WHERE id = 4", "1.18")
+            ' the re-added columns of existing rows back to what the program writes for them
+            Consulta("UPDATE RENBELIX.CONFIsoftware SET soft_simpel = '0' WHERE soft_simpel IS NULL")
+            Consulta("UPDATE RENBELIX.USUARIOS SET usu_simpel = '', pass_simpel = '' WHERE usu_simpel IS NULL")
         End Try
     End Sub
 

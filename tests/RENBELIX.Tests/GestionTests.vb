@@ -34,18 +34,6 @@ Public Class GestionTests
         If fallo IsNot Nothing Then Throw New Exception(fallo.ToString(), fallo)
     End Sub
 
-    ''' <summary>Messages the program showed while accion ran.</summary>
-    Friend Shared Function AvisosDe(ByVal accion As Action) As List(Of String)
-        Dim antes As Integer
-        SyncLock Mensajes
-            antes = Mensajes.Count
-        End SyncLock
-        accion()
-        SyncLock Mensajes
-            Return Mensajes.Skip(antes).ToList()
-        End SyncLock
-    End Function
-
     ''' <summary>The newest report of Form1.Exportar (c:\Informes\... is a plain file name here).</summary>
     Friend Shared Function Exportado() As String
         Return Directory.GetFiles(".", "c:\Informes\Informe - *.csv").OrderBy(Function(x) File.GetLastWriteTime(x)).Last()
@@ -141,7 +129,7 @@ Public Class GestionTests
     Public Sub ListaDeUsuariosModificaExportaYBorra()
         Dim cod = NuevoUsuario("Pedro", 0, "", 1, "dedo-pedro-" & Guid.NewGuid.ToString)
         Dim csv As String = Nothing
-        Dim avisos = AvisosDe(Sub() Dialogo(Function() F.Form1.ListadoDeUsuariosToolStripMenuItem, "listusu", Sub(fm)
+        Dim avisos = Mensaje(Sub() Dialogo(Function() F.Form1.ListadoDeUsuariosToolStripMenuItem, "listusu", Sub(fm)
             Dim l = DirectCast(fm, listusu)
             Dim r = l.DataGrid1.Rows.Cast(Of DataGridViewRow).First(Function(x) CInt(x.Cells(0).Value) = cod).Index
             Llamar(l, "DataGrid1_CellClick1", l.DataGrid1, New DataGridViewCellEventArgs(0, r))
@@ -171,7 +159,7 @@ Public Class GestionTests
     Public Sub DepartamentoYSeccionSeCreanYSeEditan()
         Dim dep = Siguiente("departamentos")
         Dim desc = "Compras " & Now.Ticks
-        Dim avisos = AvisosDe(Sub() Dialogo(Function() F.Form1.DepartametosToolStripMenuItem, "departamentos", Sub(fm)
+        Dim avisos = Mensaje(Sub() Dialogo(Function() F.Form1.DepartametosToolStripMenuItem, "departamentos", Sub(fm)
             Dim d = DirectCast(fm, departamentos)
             Assert.Equal(CStr(dep), d.coddepartamento.Text)
             Pulsar(d.Button1)
@@ -188,7 +176,7 @@ Public Class GestionTests
         Assert.Equal(desc & " y Ventas", Valor("SELECT descripcion FROM renbelix.departamentos WHERE id=@p0", dep))
 
         Dim sec = Siguiente("secciones")
-        avisos.AddRange(AvisosDe(Sub() Dialogo(Function() F.Form1.SeccionesToolStripMenuItem, "secciones", Sub(fm)
+        avisos.AddRange(Mensaje(Sub() Dialogo(Function() F.Form1.SeccionesToolStripMenuItem, "secciones", Sub(fm)
             Dim s = DirectCast(fm, secciones)
             Assert.Equal(CStr(sec), s.codseccion.Text)
             s.descseccion.Text = "Caja"
@@ -212,7 +200,7 @@ Public Class GestionTests
     <Fact>
     Public Sub HorarioSeCreaSeLeeYSeActualiza()
         Dim id = Siguiente("horarios")
-        Dim avisos = AvisosDe(Sub() Dialogo(Function() F.Form1.NuevoHorarioToolStripMenuItem, "Nhorario", Sub(fm)
+        Dim avisos = Mensaje(Sub() Dialogo(Function() F.Form1.NuevoHorarioToolStripMenuItem, "Nhorario", Sub(fm)
             Dim n = DirectCast(fm, Nhorario)
             Assert.Equal(CStr(id), n.Numnhorario.Text)
             n.hentr1_0.Text = "2500"
@@ -229,7 +217,7 @@ Public Class GestionTests
         Assert.Equal({"Hora Erronea", " Error , hora salida anterior a hora de entrada", "Nuevo horario guardado"}, avisos)
         Assert.Equal({"09:00", "14:00", "16:00", "19:00", "1", "0"}, Fila("SELECT lhe1, lhs1, lhe2, lhs2, ll, ml FROM renbelix.horarios WHERE id=@p0", id))
 
-        avisos = AvisosDe(Sub() Dialogo(Function() F.Form1.ListadoDeHorariosToolStripMenuItem, "listhorarios", Sub(fm)
+        avisos = Mensaje(Sub() Dialogo(Function() F.Form1.ListadoDeHorariosToolStripMenuItem, "listhorarios", Sub(fm)
             Dim h = DirectCast(fm, listhorarios)
             Pulsar(h.Button5)
             h.snhorario.SelectedIndex = id

@@ -7,19 +7,12 @@ Imports RENBELIX
 Public Module AyudaHuellas
 
     Private desde As Long
-    Private ReadOnly ficheroDedo As String = Path.Combine(Path.GetTempPath(), "hB-dedo-" & Process.GetCurrentProcess().Id & ".txt")
 
     Public ReadOnly Property F1 As Form1
         Get
             Return Global.RENBELIX.My.MyProject.Forms.Form1
         End Get
     End Property
-
-    ''' <summary>Puts a finger (its content) on the reader; Nothing lifts it.</summary>
-    Public Sub Dedo(ByVal contenido As String)
-        Environment.SetEnvironmentVariable("RENBELIX_FINGER", ficheroDedo)
-        If contenido Is Nothing Then File.Delete(ficheroDedo) Else File.WriteAllText(ficheroDedo, contenido)
-    End Sub
 
     ''' <summary>Nuevo usuario, saved without a finger (the capture finds none); returns its id.</summary>
     Public Function NuevoUsuario(ByVal nombre As String, ByVal admin As Boolean, ByVal minutos As Integer) As Integer
@@ -86,25 +79,9 @@ Public Module AyudaHuellas
         End Try
     End Sub
 
-    ''' <summary>Clicks a button of Form1 with the finger on the reader.</summary>
-    Public Sub ConDedo(ByVal contenido As String, ByVal boton As Func(Of Object))
-        Dedo(contenido)
-        EnUI(Sub() Pulsar(boton()))
-        Dedo(Nothing)
-    End Sub
-
     ''' <summary>The user's fichajes since ConUsuario made the user (ids of deleted users come back).</summary>
     Public Function Fichajes(ByVal id As Integer) As String()
         Return Consulta("SELECT accion FROM renbelix.fichajes WHERE codusuario = @p0 AND id > @p1 ORDER BY id", id, desde).Rows.Cast(Of System.Data.DataRow).Select(Function(r) CStr(r(0))).ToArray()
-    End Function
-
-    ''' <summary>The message boxes that accion (run from the test thread) made the program show.</summary>
-    Public Function Mensaje(ByVal accion As Action) As List(Of String)
-        Dim antes As Integer = Mensajes.Count
-        accion()
-        SyncLock Mensajes
-            Return Mensajes.Skip(antes).ToList()
-        End SyncLock
     End Function
 End Module
 

@@ -32,20 +32,6 @@ Public Class ListadosTests
         ConDedo(Nothing, Function() F.Form1.Button1)
     End Sub
 
-    ''' <summary>Puts that finger on the reader (Nothing: none).</summary>
-    Friend Shared Sub PonerDedo(ByVal dedo As String)
-        Dim archivo As String = Path.Combine(Path.GetTempPath(), "hC-dedo.txt")
-        If dedo Is Nothing Then File.Delete(archivo) Else File.WriteAllText(archivo, dedo)
-        Environment.SetEnvironmentVariable("RENBELIX_FINGER", archivo)
-    End Sub
-
-    ''' <summary>Clicks a button of Form1 with that finger on the reader.</summary>
-    Friend Shared Sub ConDedo(ByVal dedo As String, ByVal boton As Func(Of Object))
-        PonerDedo(dedo)
-        EnUI(Sub() Pulsar(boton()))
-        PonerDedo(Nothing)
-    End Sub
-
     ''' <summary>Usuarios > Marcar incidencia, on the UI thread: type tipo, then the finger (cancelled when refused).</summary>
     Friend Shared Sub MarcarIncidencia(ByVal dedo As String, ByVal tipo As Integer)
         AlAbrir("listinci", Sub(fm)
@@ -54,9 +40,9 @@ Public Class ListadosTests
                                 Pulsar(l.Button1)
                                 If l.Visible Then Pulsar(l.Button2)
                             End Sub)
-        PonerDedo(dedo)
+        Programa.Dedo(dedo)
         Pulsar(F.Form1.MarcarIncidenciaToolStripMenuItem)
-        PonerDedo(Nothing)
+        Programa.Dedo(Nothing)
     End Sub
 
     Friend Shared Sub Incidencia(ByVal dedo As String, ByVal tipo As Integer)
@@ -106,7 +92,7 @@ Public Class ListadosTests
 
     <Fact>
     Public Sub FichajesEmparejadosSumanLasHorasDeCadaPar()
-        Dim avisos = AvisosDe(Sub() Dialogo(Function() F.Form1.ListadoDeFichajesEmparejadosToolStripMenuItem, "fichemp", Sub(fm)
+        Dim avisos = Mensaje(Sub() Dialogo(Function() F.Form1.ListadoDeFichajesEmparejadosToolStripMenuItem, "fichemp", Sub(fm)
             Dim e = DirectCast(fm, fichemp)
             FechasDeHoy(e, e.MC1, e.MC2)
             Pulsar(e.Button1)
@@ -185,11 +171,11 @@ Public Class ListadosTests
 
     <Fact>
     Public Sub IncidenciasSeListanConSusHorasYLasAbiertasSeVen()
-        Dim avisos = AvisosDe(Sub() Incidencia("dedo ana hC", 0))
+        Dim avisos = Mensaje(Sub() Incidencia("dedo ana hC", 0))
         Dim fila = Consulta("SELECT hora_inicio, hora_final, nombre_incidencia FROM renbelix.incidencias WHERE codusuario=@p0", ana).Rows
         Assert.Equal(1, fila.Count)
         Dim s = DateDiff("s", CDate(fila(0)(0)), CDate(fila(0)(1)))
-        avisos.AddRange(AvisosDe(Sub() Dialogo(Function() F.Form1.ListadoDeIncidenciasToolStripMenuItem, "Listadoinci", Sub(fm)
+        avisos.AddRange(Mensaje(Sub() Dialogo(Function() F.Form1.ListadoDeIncidenciasToolStripMenuItem, "Listadoinci", Sub(fm)
             Dim l = DirectCast(fm, Listadoinci)
             FechasDeHoy(l, l.MC1, l.MC2)
             Pulsar(l.Button1)

@@ -112,6 +112,33 @@ Public Module Programa
         End If
     End Sub
 
+    Private ReadOnly ficheroDedo As String = Path.Combine(Path.GetTempPath(), "renbelix-dedo-" & Process.GetCurrentProcess().Id & ".txt")
+
+    ''' <summary>Puts a finger (its content) on the stand-in's reader; Nothing lifts it.</summary>
+    Public Sub Dedo(ByVal contenido As String)
+        Environment.SetEnvironmentVariable("RENBELIX_FINGER", ficheroDedo)
+        If contenido Is Nothing Then File.Delete(ficheroDedo) Else File.WriteAllText(ficheroDedo, contenido)
+    End Sub
+
+    ''' <summary>Clicks a button or menu item of the program with that finger on the reader.</summary>
+    Public Sub ConDedo(ByVal contenido As String, ByVal boton As Func(Of Object))
+        Dedo(contenido)
+        EnUI(Sub() Pulsar(boton()))
+        Dedo(Nothing)
+    End Sub
+
+    ''' <summary>The message boxes that accion (run from the test thread) made the program show.</summary>
+    Public Function Mensaje(ByVal accion As Action) As List(Of String)
+        Dim antes As Integer
+        SyncLock Mensajes
+            antes = Mensajes.Count
+        End SyncLock
+        accion()
+        SyncLock Mensajes
+            Return Mensajes.Skip(antes).ToList()
+        End SyncLock
+    End Function
+
     ''' <summary>Clicks a button or menu item through its own Click event, as a user does.</summary>
     Public Sub Pulsar(ByVal control As Object)
         control.GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {EventArgs.Empty})

@@ -15,11 +15,11 @@ Public Class Nhorario
     End Sub
 
     ''' <summary>
-    ''' Hide keeps this form instance and the times typed into it, so they are still there when it
-    ''' is shown again.
+    ''' Closing a dialog keeps this form instance and the times typed into it, so they are still
+    ''' there when it is shown again.
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Me.Hide()
+        Me.Close()
 
     End Sub
 
@@ -819,7 +819,7 @@ Public Class Nhorario
     ''' raised a warning can still reach the save.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        ' If this call throws, the confirmation and the Hide below are skipped and the form stays
+        ' If this call throws, the confirmation and the Close below are skipped and the form stays
         ' open.
         Form1.insertnhorario()
         Select Case Form1.idioma
@@ -828,8 +828,8 @@ Public Class Nhorario
             Case 1
                 MsgBox("New Schedule Saved")
         End Select
-        ' Hidden, not closed, so the entered times remain in the controls.
-        Me.Hide()
+        ' Closing a dialog keeps its instance, so the entered times remain in the controls.
+        Me.Close()
 
         
     End Sub

@@ -2,8 +2,8 @@ Imports MySql.Data.MySqlClient
 Public Class confisoftware
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        ' Hide keeps this instance and its field values for the next Show.
-        Me.Hide()
+        ' Closing a dialog keeps this instance and its field values for the next ShowDialog.
+        Me.Close()
         Form1.Show()
     End Sub
 

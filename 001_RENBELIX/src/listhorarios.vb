@@ -26,16 +26,16 @@ Public Class listhorarios
 
 
         End Select
-        ' Resets to the selection step so the form reopens there, since Hide keeps this instance
-        ' alive.
+        ' Resets to the selection step so the form reopens there, since closing a dialog keeps this
+        ' instance alive.
         Me.GroupBox1.Visible = True
         Me.GroupBox2.Visible = False
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        ' Hides without resetting the panels, so the form reappears on the same step.
-        Me.Hide()
+        ' Closes without resetting the panels, so the form reappears on the same step.
+        Me.Close()
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click

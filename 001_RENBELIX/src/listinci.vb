@@ -1,8 +1,8 @@
 Public Class listinci
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        ' Hides instead of closing, so the current selection stays when the form is shown again.
-        Me.Hide()
+        ' Closing a dialog keeps its instance, so the current selection stays when it is shown again.
+        Me.Close()
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -10,7 +10,7 @@ Public Class listinci
         If (linci.SelectedIndex > 0) Then
             Form1.inci = linci.SelectedIndex
             Form1.regincidencia()
-            Me.Hide()
+            Me.Close()
         Else
             ' Idioma values other than 0 or 1 show no warning.
             Select Case Form1.idioma

@@ -67,11 +67,11 @@ Public Class listusu
     End Sub
 
     ''' <summary>
-    ''' Hide rather than Close keeps the form instance and its loaded fields alive for the next time
-    ''' it is shown.
+    ''' Closing a dialog keeps the form instance and its loaded fields alive for the next time it
+    ''' is shown.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Me.Hide()
+        Me.Close()
     End Sub
 
 

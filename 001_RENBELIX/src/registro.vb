@@ -130,7 +130,7 @@ Public Class registro
                     ' The mail goes out only after settings and files are stored, so a failed send
                     ' never undoes the activation.
                     enviar_Email("Programa Registrado con exito", email.Text & " - " & registradoa.Text & " - " & nmaquina.Text & " - " & nserie.Text)
-                    Me.Hide()
+                    Me.Close()
                     Form1.Show()
                     Form1.Focus()
                 Else
@@ -240,7 +240,7 @@ Public Class registro
 
                 enviar_Email("Version de Prueba", "Version de Prueba " & email.Text & " - " & registradoa.Text)
                 Form1.Label18.Text = "Dispone de 30 dias de prueba"
-                Me.Hide()
+                Me.Close()
                 Form1.regipru = "1"
                 Form1.Show()
             End If

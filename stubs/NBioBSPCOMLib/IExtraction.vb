@@ -1,4 +1,4 @@
-' Stand-in for the NITGEN fingerprint SDK (NBioBSPCOMLib) and its reader: reads the finger into a FIR text.
+' Stand-in for the NITGEN fingerprint SDK (NBioBSPCOMLib) and its reader: reads the finger into a FIR text and lifts it.
 Public Class IExtraction
     Public Property ErrorCode As Integer
     Public Property ErrorDescription As String = ""
@@ -20,6 +20,7 @@ Public Class IExtraction
             ErrorDescription = "No finger on the reader"
         Else
             TextEncodeFIR = FIR(d)
+            Levantar()
             ErrorCode = 0
             ErrorDescription = ""
         End If

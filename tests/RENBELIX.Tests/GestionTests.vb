@@ -18,7 +18,8 @@ Public Class GestionTests
 
     ''' <summary>
     ''' Opens a dialog from a menu of Form1 (taken on the UI thread: My.Forms is per thread) and
-    ''' runs accion on it; accion's failure comes back here.
+    ''' runs accion on it; accion's failure comes back here. A dialog that closed itself must give
+    ''' the main window back.
     ''' </summary>
     Friend Shared Sub Dialogo(ByVal menu As Func(Of ToolStripMenuItem), ByVal nombre As String, ByVal accion As Action(Of Form))
         Dim fallo As Exception = Nothing
@@ -30,8 +31,13 @@ Public Class GestionTests
                             End Try
                             If fm.Visible Then fm.Close()
                         End Sub)
-        EnUI(Sub() Pulsar(menu()))
+        Dim activa As Boolean
+        EnUI(Sub()
+                 Pulsar(menu())
+                 activa = F.Form1.Enabled
+             End Sub)
         If fallo IsNot Nothing Then Throw New Exception(fallo.ToString(), fallo)
+        Assert.True(activa, nombre & " left the main window disabled")
     End Sub
 
     ''' <summary>The newest report of Form1.Exportar (c:\Informes\... is a plain file name here).</summary>

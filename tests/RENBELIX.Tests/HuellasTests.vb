@@ -129,6 +129,33 @@ Public Class HuellasTests
     End Sub
 
     <Fact>
+    Public Sub ConElLectorHamsterCadaToqueEntraUnaVez()
+        ConUsuario("Leo hB", False, 10, "dedo leo hB",
+                   Sub(id)
+                       EnUI(Sub()
+                                ' Hamster II's reading loop never ends by itself: after two touches
+                                ' the test stops it, and an unknown finger gives it its last turn
+                                Dim toques = 0
+                                Dim reloj As New System.Windows.Forms.Timer With {.Interval = 200}
+                                AddHandler reloj.Tick, Sub()
+                                                           If File.Exists(Environment.GetEnvironmentVariable("RENBELIX_FINGER")) Then Return
+                                                           toques += 1
+                                                           If toques = 3 Then
+                                                               reloj.Stop()
+                                                               GetType(Form1).GetField("CancelCapture", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(F1, True)
+                                                           End If
+                                                           Dedo(If(toques = 3, "dedo de nadie hB", "dedo leo hB"))
+                                                       End Sub
+                                reloj.Start()
+                                F1.CheckBox1.Checked = True
+                                F1.CheckBox1.Checked = False
+                            End Sub)
+                       Assert.Equal({"Inicio Sesion", "Inicio Sesion"}, Fichajes(id))
+                       EnUI(Sub() Pulsar(F1.Button2))
+                   End Sub)
+    End Sub
+
+    <Fact>
     Public Sub HuellaDesconocidaOSinDedoNoEntra()
         Dim filas = Consulta("SELECT COUNT(*) FROM renbelix.fichajes").Rows(0)(0)
         ConDedo("dedo de nadie hB", Function() F1.Button1)

@@ -46,7 +46,6 @@ Public Module Programa
                          Catch ex As Exception
                              fallo = ex
                          End Try
-                         Reactivar()
                          hecho.Set()
                      End Sub)
         If Not hecho.Wait(180000) Then Throw New TimeoutException("UI")
@@ -59,18 +58,6 @@ Public Module Programa
         vigia.Start()
         For Each trabajo In trabajos.GetConsumingEnumerable()
             trabajo()
-        Next
-    End Sub
-
-    ''' <summary>
-    ''' Windows enables the other forms again when a modal dialog is hidden (Me.Hide); mono leaves
-    ''' them disabled, so the harness does what Windows does once no modal form is showing.
-    ''' </summary>
-    Private Sub Reactivar()
-        Dim formas = Application.OpenForms.Cast(Of Form).ToList()
-        If formas.Any(Function(x) x.Visible AndAlso x.Modal) Then Return
-        For Each f In formas
-            f.Enabled = True
         Next
     End Sub
 

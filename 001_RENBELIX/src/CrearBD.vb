@@ -62,6 +62,7 @@ Public Class CrearBD
         mysqlTempo.ExecuteNonQuery()
         Catch
             MsgBox("Error de Conexion.")
+            conec.Close()
             Exit Sub
         End Try
         PB.Value = 20
@@ -70,7 +71,7 @@ Public Class CrearBD
         ' settings and files below, and skips conec.Close. A later run then stops at the CREATE
         ' DATABASE step above.
         ssql = "CREATE TABLE `RENBELIX`.`USUARIOS` (" & _
-               "  `id` int(11) NULL AUTO_INCREMENT," & _
+               "  `id` int(11) NOT NULL AUTO_INCREMENT," & _
                "  PRIMARY KEY (`id`)" & _
                ") ENGINE=InnoDB;"
         mysqlTempo = New MySqlCommand
@@ -233,7 +234,7 @@ Public Class CrearBD
         mysqlTempo.ExecuteNonQuery()
         PB.Value = 30
         ssql = "CREATE TABLE `RENBELIX`.`CONFIsoftware` (" & _
-       "  `id` int(11) NULL AUTO_INCREMENT," & _
+       "  `id` int(11) NOT NULL AUTO_INCREMENT," & _
        "  PRIMARY KEY (`id`)" & _
        ") ENGINE=InnoDB;"
         mysqlTempo = New MySqlCommand
@@ -274,7 +275,7 @@ Public Class CrearBD
         ' DEPARTAMENTOS and secciones have no foreign key between them. secciones.ndepartamento is
         ' a plain varchar(40).
         ssql = "CREATE TABLE `RENBELIX`.`DEPARTAMENTOS` (" & _
-               "  `id` int(11) NULL AUTO_INCREMENT," & _
+               "  `id` int(11) NOT NULL AUTO_INCREMENT," & _
                "  PRIMARY KEY (`id`)" & _
                ") ENGINE=InnoDB;"
         mysqlTempo = New MySqlCommand
@@ -290,7 +291,7 @@ Public Class CrearBD
         mysqlTempo.ExecuteNonQuery()
         PB.Value = 35
         ssql = "CREATE TABLE `RENBELIX`.`secciones` (" & _
-     "  `id` int(11) NULL AUTO_INCREMENT," & _
+     "  `id` int(11) NOT NULL AUTO_INCREMENT," & _
      "  PRIMARY KEY (`id`)" & _
      ") ENGINE=InnoDB;"
         mysqlTempo = New MySqlCommand
@@ -313,7 +314,7 @@ Public Class CrearBD
 
         PB.Value = 40
         ssql = "CREATE TABLE `RENBELIX`.`CONFIGURACION` (" & _
-     "  `id` int(11) NULL AUTO_INCREMENT," & _
+     "  `id` int(11) NOT NULL AUTO_INCREMENT," & _
      "  PRIMARY KEY (`id`)" & _
      ") ENGINE=InnoDB;"
         mysqlTempo = New MySqlCommand
@@ -340,14 +341,14 @@ Public Class CrearBD
         ' Only targets an existing row because the loop above just inserted ids 1 to 51 into a
         ' freshly created table. If the loop count shrinks below 4 or the loop moves after this
         ' line, the update matches no row and reports no error.
-        ssql = "update RENBELIX.configuracion set valor ='1.18' where id = '4'"
+        ssql = "update RENBELIX.CONFIGURACION set valor ='1.18' where id = '4'"
         mysqlTempo = New MySqlCommand
         mysqlTempo.CommandText = ssql
         mysqlTempo.CommandType = CommandType.Text
         mysqlTempo.Connection = conec
         mysqlTempo.ExecuteNonQuery()
         ssql = "CREATE TABLE `RENBELIX`.`Tipos_Incidencia` (" & _
-          "  `id` int(11) NULL AUTO_INCREMENT," & _
+          "  `id` int(11) NOT NULL AUTO_INCREMENT," & _
           "  PRIMARY KEY (`id`)" & _
           ") ENGINE=InnoDB;"
         mysqlTempo = New MySqlCommand
@@ -373,7 +374,7 @@ Public Class CrearBD
         Next
         ' fichajes stores Fecha as a DATE but Hora as free text up to 40 characters.
         ssql = "CREATE TABLE `RENBELIX`.`fichajes` (" & _
-          "  `id` int(11) NULL AUTO_INCREMENT," & _
+          "  `id` int(11) NOT NULL AUTO_INCREMENT," & _
           "  PRIMARY KEY (`id`)" & _
           ") ENGINE=InnoDB;"
         mysqlTempo = New MySqlCommand
@@ -418,7 +419,7 @@ Public Class CrearBD
         mysqlTempo.Connection = conec
         mysqlTempo.ExecuteNonQuery()
         ssql = "CREATE TABLE `RENBELIX`.`Horarios` (" & _
-   "  `id` int(11) NULL AUTO_INCREMENT," & _
+   "  `id` int(11) NOT NULL AUTO_INCREMENT," & _
    "  PRIMARY KEY (`id`)" & _
    ") ENGINE=InnoDB;"
         mysqlTempo = New MySqlCommand
@@ -691,7 +692,7 @@ Public Class CrearBD
         mysqlTempo.ExecuteNonQuery()
 
         ssql = "CREATE TABLE `RENBELIX`.`incidencias` (" & _
-       "  `id` int(11) NULL AUTO_INCREMENT," & _
+       "  `id` int(11) NOT NULL AUTO_INCREMENT," & _
        "  PRIMARY KEY (`id`)" & _
        ") ENGINE=InnoDB;"
         mysqlTempo = New MySqlCommand
@@ -832,7 +833,8 @@ Public Class CrearBD
         MsgBox("Proceso Finalizado, es preciso reiniciar el equipo")
         ' The -r -f -t 00 options ask Windows to restart at once and force running applications
         ' closed. Shell does not wait for it. The End statement that follows stops this process
-        ' immediately, so no form closing events run.
+        ' immediately, so no form closing events run and the settings are saved first.
+        My.Settings.Save()
         Shell("shutdown.exe -r -f -t 00")
         End
         Me.Close()

@@ -33,6 +33,8 @@ Public Class departamentos
 
     Private Sub DataGrid2_CellContentDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGrid2.CellContentDoubleClick
         ' Column 0 of the clicked row holds the ID used as the lookup key.
+        ' The column header row (-1) and the empty new row at the bottom hold no record.
+        If e.RowIndex < 0 OrElse DataGrid2.Rows(e.RowIndex).IsNewRow Then Exit Sub
         Dim ID As Object = DataGrid2.Rows(e.RowIndex).Cells(0).Value
 
         ' Closing first means Open below never meets an already open connection.
@@ -59,11 +61,12 @@ Public Class departamentos
 
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
+                    Form1.DBCon.Close()
                     Exit Sub
                 End Try
             End While
         Catch
-
+            MsgBox("Error " & Err.Description)
         End Try
 
         Form1.DBCon.Close()

@@ -167,12 +167,12 @@ Partial Public Class Form1
 
                 .cod.Text = rs2("id")
                 .nombre.Text = rs2("nombre")
-                ' A null APELLIDOS is skipped and the field keeps its previous text. The unguarded
-                ' fields throw on a null value.
+                ' A null APELLIDOS leaves the field empty. The unguarded fields throw on a null
+                ' value.
                 Try
                     .apellidos.Text = rs2("APELLIDOS")
                 Catch
-
+                    .apellidos.Text = ""
                 End Try
                 .telefono.Text = rs2("telefono")
                 .email.Text = rs2("email")
@@ -370,7 +370,7 @@ Partial Public Class Form1
             Me.DBCon.Open()
             ' temporal is one shared table that is rebuilt on every run. All data columns are
             ' varchar(40), so times are stored as CStr text in the current culture's format.
-            crearrtablatemp = "CREATE TABLE `" + tabla + "` (  `id` int(11) NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
+            crearrtablatemp = "CREATE TABLE `" + tabla + "` (  `id` int(11) NOT NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
             cmd = New MySqlCommand()
             cmd.CommandText = crearrtablatemp
             cmd.CommandType = CommandType.Text
@@ -447,17 +447,18 @@ Partial Public Class Form1
                     fecha4 = rs("fecha")
 
                     Try
-                        ' A null or missing retraso column throws and is ignored, so retraso4
-                        ' keeps the previous row's value (zero on the first row). The same holds
-                        ' for anticipo4.
+                        ' A null or missing retraso column throws and counts as zero for this
+                        ' row. The same holds for anticipo4.
                         retraso4 = rs("retraso")
 
                     Catch
+                        retraso4 = Nothing
                     End Try
                     Try
                         anticipo4 = rs("anticipo")
 
                     Catch
+                        anticipo4 = Nothing
                     End Try
 
 
@@ -546,10 +547,10 @@ Partial Public Class Form1
                 sumatotaltrabajadominutos = "0"
                 sumatotaltrabajadosegundos = "0"
 
-                ' An unset Date has Day = 1, so for totals under 24 hours only Hour counts. For
-                ' example, a total of 9 h 5 min 3 s prints as "09:05:03".
-                If Not tiempo_trabajadototal.Day = 1 Then
-                    sumatotaltrabajadohoras = 24 * tiempo_trabajadototal.Day
+                ' Each whole day past the unset Date counts 24 hours. For example, a total of
+                ' 9 h 5 min 3 s prints as "09:05:03" and one of 25 h as "25:00:00".
+                If (tiempo_trabajadototal - Date.MinValue).Days > 0 Then
+                    sumatotaltrabajadohoras = 24 * (tiempo_trabajadototal - Date.MinValue).Days
                 End If
                 sumatotaltrabajadohoras = Int(sumatotaltrabajadohoras) + tiempo_trabajadototal.Hour
                 ' Pads one-digit parts to two digits, so 5 becomes "05". Longer hour counts are
@@ -572,8 +573,8 @@ Partial Public Class Form1
                 sumatotalretrasominutos = "0"
                 sumatotalretrasosegundos = "0"
 
-                If Not fechacoutHora.Day = 1 Then
-                    sumatotalretrasohoras = 24 * fechacoutHora.Day
+                If (fechacoutHora - Date.MinValue).Days > 0 Then
+                    sumatotalretrasohoras = 24 * (fechacoutHora - Date.MinValue).Days
                 End If
                 sumatotalretrasohoras = Int(sumatotalretrasohoras) + fechacoutHora.Hour
                 If Len(sumatotalretrasohoras) = 1 Then
@@ -594,8 +595,8 @@ Partial Public Class Form1
                 sumatotalgandadominutos = "0"
                 sumatotalgandadosegundos = "0"
 
-                If Not tiempo_trabajadodate2.Day = 1 Then
-                    sumatotalgandadohoras = 24 * tiempo_trabajadodate2.Day
+                If (tiempo_trabajadodate2 - Date.MinValue).Days > 0 Then
+                    sumatotalgandadohoras = 24 * (tiempo_trabajadodate2 - Date.MinValue).Days
                 End If
                 sumatotalgandadohoras = Int(sumatotalgandadohoras) + tiempo_trabajadodate2.Hour
                 If Len(sumatotalgandadohoras) = 1 Then

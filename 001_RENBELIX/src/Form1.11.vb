@@ -283,7 +283,7 @@ Partial Public Class Form1
                 f3 = Format(fechainterno.Date, "yyyy/mm/dd")
                 ' Every column except id is varchar(40). Dates, times and hours are stored as the
                 ' strings CStr produces, so their format follows the machine's regional settings.
-                sql = "CREATE TABLE `RENBELIX`.`" + tabla + "` (  `id` int(11) NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
+                sql = "CREATE TABLE `RENBELIX`.`" + tabla + "` (  `id` int(11) NOT NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
                 objcmd = New MySqlCommand
                 objcmd.CommandText = sql
                 objcmd.CommandType = CommandType.Text
@@ -379,16 +379,16 @@ Partial Public Class Form1
                         fechafinal = CDate(DR("Hora_final"))
                     Catch
                     End Try
-                    ' If the duration can't be worked out, tiempoincidencia keeps the previous
-                    ' row's value (zero on the first row), and that value is added and stored
-                    ' again.
+                    ' If the duration can't be worked out, it counts as zero for this row.
                     Try
                         tiempoincidencia = CDate(sTiempo(hora1, fechafinal))
                     Catch
+                        tiempoincidencia = Nothing
                     End Try
                     ' totalhora starts at DateTime's zero value and collects each duration as
                     ' hours, minutes and seconds. For example, 2:30:00 plus 1:45:00 gives 4:15:00.
-                    ' Past 24 hours the extra spills into the date part instead of the hour.
+                    ' Past 24 hours the extra goes into the date part, and the label below counts
+                    ' it back in hours.
                     totalhora = totalhora.AddHours(tiempoincidencia.Hour)
                     totalhora = totalhora.AddMinutes(tiempoincidencia.Minute)
                     totalhora = totalhora.AddSeconds(tiempoincidencia.Second)
@@ -424,9 +424,9 @@ Partial Public Class Form1
                     Case 0
                         ' idioma 0 gives Spanish text and 1 gives English. Any other value leaves
                         ' the label unchanged.
-                        .thoras.Text = "Total Horas en Incidencias: " & CStr(totalhora)
+                        .thoras.Text = "Total Horas en Incidencias: " & Int((totalhora - Date.MinValue).TotalHours) & Format(totalhora, ":mm:ss")
                     Case 1
-                        .thoras.Text = "Total Hours in Incidence: " & CStr(totalhora)
+                        .thoras.Text = "Total Hours in Incidence: " & Int((totalhora - Date.MinValue).TotalHours) & Format(totalhora, ":mm:ss")
                 End Select
                 ToolStripStatusLabel1.Text = ""
             End If

@@ -41,6 +41,7 @@ Partial Public Class Form1
             DBread = DBCmd.ExecuteReader()
         Catch
             MsgBox("Error " & Err.Description)
+            DBCon.Close()
             Exit Sub
         End Try
         While DBread.Read
@@ -80,6 +81,7 @@ Partial Public Class Form1
             DBread = DBCmd.ExecuteReader()
         Catch
             MsgBox("Error " & Err.Description)
+            DBCon.Close()
             Exit Sub
         End Try
         While DBread.Read

@@ -24,7 +24,7 @@ Partial Public Class Form1
         End Try
         Panel3.Visible = False
     End Sub
-    Public Function creararchivobat(ByVal comand As String, ByVal ruta As String, Optional ByVal ErrInfo As String = "") As Boolean
+    Public Function creararchivobat(ByVal comand As String, ByVal ruta As String, Optional ByRef ErrInfo As String = "") As Boolean
         Dim Escritura As System.IO.StreamWriter
         ' Returns False unless the whole write succeeds.
         creararchivobat = False
@@ -47,7 +47,6 @@ Partial Public Class Form1
             comando = "taskkill /im explorer.exe /f"
             ruta += "bin\"
             creararchivobat(comando, ruta + "copia.bat")
-            Process.Start(ruta + "copia.bat")
             ' Shell below runs "copia.bat" by relative name, so the working directory must be the
             ' folder the file was written to.
             System.IO.Directory.SetCurrentDirectory(ruta)
@@ -110,7 +109,7 @@ Partial Public Class Form1
         ' Settings are saved first because End stops the process without the usual form closing.
         My.Settings.Save()
         ' "-s" shuts down, "-f" forces programs closed, and "-t 00" means no delay.
-        Shell("shutdown.exe -s -f -t 00 -")
+        Shell("shutdown.exe -s -f -t 00")
         End
     End Sub
 

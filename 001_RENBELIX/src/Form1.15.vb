@@ -360,10 +360,10 @@ Partial Public Class Form1
             For Each singleprog In listaprocesos
                 Try
                     If tsoft1 < Int(tp1.Text) * 60 Then
+                        If Not fincheck Then tsoft1 = tsoft1 + 1
                         fincheck = True
                         vent1.Visible = True
                         vent1.Text = Mid(soft1.Text, 1, 20)
-                        tsoft1 = tsoft1 + 1
                         ci1.Text = Int(tp1.Text) * 60 - tsoft1
 
                         If Int(ci1.Text) = 50 Then
@@ -388,7 +388,6 @@ Partial Public Class Form1
                         vent1.Visible = False
                         C1.Visible = False
                         ci1.Visible = False
-                        tsoft1 = 0
                         aviso.TopMost = False
                         aviso.Hide()
                         accion.Text = "Fin programa " & np1.Text & " exceso de tiempo"
@@ -449,10 +448,14 @@ Partial Public Class Form1
             For Each singleprog In listaprocesos
 
 
+                Try
+                    singleprog.Kill()
+                Catch
+                    MsgBox("Error " & Err.Description)
+                    Continue For
+                End Try
                 accion.Text = "Fin programa " & np4.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
-
-                singleprog.Kill()
                 vent4.Visible = False
                 C4.Visible = False
                 tsoft4 = 0
@@ -475,10 +478,14 @@ Partial Public Class Form1
             For Each singleprog In listaprocesos
 
 
+                Try
+                    singleprog.Kill()
+                Catch
+                    MsgBox("Error " & Err.Description)
+                    Continue For
+                End Try
                 accion.Text = "Fin programa " & np5.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
-
-                singleprog.Kill()
                 vent5.Visible = False
                 C5.Visible = False
                 tsoft5 = 0
@@ -501,10 +508,14 @@ Partial Public Class Form1
             For Each singleprog In listaprocesos
 
 
+                Try
+                    singleprog.Kill()
+                Catch
+                    MsgBox("Error " & Err.Description)
+                    Continue For
+                End Try
                 accion.Text = "Fin programa " & np1.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
-
-                singleprog.Kill()
                 vent1.Visible = False
                 C1.Visible = False
                 tsoft1 = 0

@@ -15,12 +15,15 @@ Partial Public Class Form1
     ''' <summary>
     ''' This kills every running process whose name matches np1 and hides that slot's panel and
     ''' warning. The reset sits inside the loop, so it happens only if at least one process was
-    ''' found. Any exception ends the loop without notice.
+    ''' found. A copy that cannot be killed (already gone, or refused) is passed over.
     ''' </summary>
     Private Sub cerra_p1()
         Try
             For Each pr As Process In Process.GetProcessesByName(np1.Text)
-                pr.Kill()
+                Try
+                    pr.Kill()
+                Catch
+                End Try
                 vent1.Visible = False
                 C1.Visible = False
                 tsoft1 = 0
@@ -34,7 +37,10 @@ Partial Public Class Form1
     Private Sub cerra_p2()
         Try
             For Each pr As Process In Process.GetProcessesByName(np2.Text)
-                pr.Kill()
+                Try
+                    pr.Kill()
+                Catch
+                End Try
 
                 vent2.Visible = False
                 C2.Visible = False
@@ -49,7 +55,10 @@ Partial Public Class Form1
     Private Sub cerra_p3()
         Try
             For Each pr As Process In Process.GetProcessesByName(np3.Text)
-                pr.Kill()
+                Try
+                    pr.Kill()
+                Catch
+                End Try
 
                 vent3.Visible = False
                 C3.Visible = False
@@ -64,7 +73,10 @@ Partial Public Class Form1
     Private Sub cerra_p4()
         Try
             For Each pr As Process In Process.GetProcessesByName(np4.Text)
-                pr.Kill()
+                Try
+                    pr.Kill()
+                Catch
+                End Try
                 vent4.Visible = False
                 C4.Visible = False
                 tsoft4 = 0
@@ -78,7 +90,10 @@ Partial Public Class Form1
     Private Sub cerra_p5()
         Try
             For Each pr As Process In Process.GetProcessesByName(np5.Text)
-                pr.Kill()
+                Try
+                    pr.Kill()
+                Catch
+                End Try
 
                 vent5.Visible = False
                 C5.Visible = False
@@ -93,7 +108,10 @@ Partial Public Class Form1
     Private Sub cerra_p6()
         Try
             For Each pr As Process In Process.GetProcessesByName(np6.Text)
-                pr.Kill()
+                Try
+                    pr.Kill()
+                Catch
+                End Try
                 vent6.Visible = False
                 c6.Visible = False
                 tsoft6 = 0
@@ -107,7 +125,10 @@ Partial Public Class Form1
     Private Sub cerra_p7()
         Try
             For Each pr As Process In Process.GetProcessesByName(np7.Text)
-                pr.Kill()
+                Try
+                    pr.Kill()
+                Catch
+                End Try
                 vent7.Visible = False
                 c7.Visible = False
                 tsoft7 = 0
@@ -121,7 +142,10 @@ Partial Public Class Form1
     Private Sub cerra_p8()
         Try
             For Each pr As Process In Process.GetProcessesByName(np8.Text)
-                pr.Kill()
+                Try
+                    pr.Kill()
+                Catch
+                End Try
                 vent8.Visible = False
                 c8.Visible = False
                 tsoft8 = 0
@@ -135,7 +159,10 @@ Partial Public Class Form1
     Private Sub cerra_p9()
         Try
             For Each pr As Process In Process.GetProcessesByName(np9.Text)
-                pr.Kill()
+                Try
+                    pr.Kill()
+                Catch
+                End Try
                 vent9.Visible = False
                 c9.Visible = False
                 tsoft9 = 0
@@ -151,7 +178,10 @@ Partial Public Class Form1
     Private Sub cerra_p10()
         Try
             For Each pr As Process In Process.GetProcessesByName(np10.Text)
-                pr.Kill()
+                Try
+                    pr.Kill()
+                Catch
+                End Try
                 vent10.Visible = False
                 C10.Visible = False
                 tsoft10 = 0
@@ -166,7 +196,10 @@ Partial Public Class Form1
     Private Sub cerra_p11()
         Try
             For Each pr As Process In Process.GetProcessesByName(np11.Text)
-                pr.Kill()
+                Try
+                    pr.Kill()
+                Catch
+                End Try
                 vent11.Visible = False
                 C11.Visible = False
                 tsoft11 = 0
@@ -181,7 +214,10 @@ Partial Public Class Form1
     Private Sub cerra_p12()
         Try
             For Each pr As Process In Process.GetProcessesByName(np12.Text)
-                pr.Kill()
+                Try
+                    pr.Kill()
+                Catch
+                End Try
                 vent12.Visible = False
                 C12.Visible = False
                 tsoft12 = 0
@@ -196,7 +232,10 @@ Partial Public Class Form1
     Private Sub cerra_p13()
         Try
             For Each pr As Process In Process.GetProcessesByName(np13.Text)
-                pr.Kill()
+                Try
+                    pr.Kill()
+                Catch
+                End Try
                 vent13.Visible = False
                 C13.Visible = False
                 tsoft13 = 0
@@ -211,7 +250,10 @@ Partial Public Class Form1
     Private Sub cerra_p14()
         Try
             For Each pr As Process In Process.GetProcessesByName(np14.Text)
-                pr.Kill()
+                Try
+                    pr.Kill()
+                Catch
+                End Try
                 vent14.Visible = False
                 C14.Visible = False
                 tsoft14 = 0
@@ -226,7 +268,10 @@ Partial Public Class Form1
     Private Sub cerra_p15()
         Try
             For Each pr As Process In Process.GetProcessesByName(np15.Text)
-                pr.Kill()
+                Try
+                    pr.Kill()
+                Catch
+                End Try
                 vent15.Visible = False
                 C15.Visible = False
                 tsoft15 = 0
@@ -241,7 +286,10 @@ Partial Public Class Form1
     Private Sub cerra_p16()
         Try
             For Each pr As Process In Process.GetProcessesByName(np16.Text)
-                pr.Kill()
+                Try
+                    pr.Kill()
+                Catch
+                End Try
                 vent16.Visible = False
                 C16.Visible = False
                 tsoft16 = 0
@@ -421,9 +469,14 @@ Partial Public Class Form1
     Private Sub C2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C2.Click
         Try
             For Each pr As Process In Process.GetProcessesByName(np2.Text)
+                Try
+                    pr.Kill()
+                Catch
+                    MsgBox("Error " & Err.Description)
+                    Continue For
+                End Try
                 accion.Text = "Fin programa " & np2.Text & " manual"
                 anotar_fichaje(CInt(textcompro.Text), accion.Text)
-                pr.Kill()
                 vent2.Visible = False
                 C2.Visible = False
                 tsoft2 = 0
@@ -437,9 +490,14 @@ Partial Public Class Form1
     Private Sub C3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C3.Click
         Try
             For Each pr As Process In Process.GetProcessesByName(np3.Text)
+                Try
+                    pr.Kill()
+                Catch
+                    MsgBox("Error " & Err.Description)
+                    Continue For
+                End Try
                 accion.Text = "Fin programa " & np3.Text & " manual"
                 anotar_fichaje(CInt(textcompro.Text), accion.Text)
-                pr.Kill()
                 vent3.Visible = False
                 C3.Visible = False
                 tsoft3 = 0
@@ -469,13 +527,12 @@ Partial Public Class Form1
                     ' error and the slot is reset by the vn check.
                     If tsoft2 < Int(tp2.Text) * 60 Then
 
+                        ' tsoft2 goes up once a tick, however many copies of the program run.
+                        If Not vn Then tsoft2 = tsoft2 + 1
                         vn = True
                         vent2.Visible = True
                         ' Only the first 20 characters of the button caption are shown.
                         vent2.Text = Mid(soft2.Text, 1, 20)
-                        ' tsoft2 goes up once for each matching process on every tick. With two
-                        ' copies running, the limit is reached in half the time.
-                        tsoft2 = tsoft2 + 1
                         ci2.Text = (Int(tp2.Text) * 60) - tsoft2
                         If Int(ci2.Text) = 50 Then
                             aviso2.TopMost = True
@@ -492,13 +549,12 @@ Partial Public Class Form1
                         ' checked.
                         Label14.Text = Trim(pr.MainWindowTitle.ToString)
                     Else
-                        ' After a kill for exceeding the limit, the counter is reset to 0. A new
-                        ' start of the program gets the full time again.
+                        ' Every copy is killed at the limit; the counter is reset by the vn check
+                        ' below once none is left, so a new start gets the full time again.
                         pr.Kill()
                         vent2.Visible = False
                         C2.Visible = False
                         ci2.Visible = False
-                        tsoft2 = 0
                         aviso2.TopMost = False
                         aviso2.Hide()
                         accion.Text = "Fin programa " & np2.Text & " exceso de tiempo"
@@ -539,10 +595,10 @@ Partial Public Class Form1
                     ' increment, so a value of 0 kills on the first tick.
                     If tsoft3 < Int(tp3.Text) * 60 Then
 
+                        If Not vn Then tsoft3 = tsoft3 + 1
                         vn = True
                         vent3.Visible = True
                         vent3.Text = Mid(soft3.Text, 1, 20)
-                        tsoft3 = tsoft3 + 1
                         ci3.Text = (Int(tp3.Text) * 60) - tsoft3
                         If Int(ci3.Text) = 50 Then
                             aviso3.TopMost = True
@@ -561,7 +617,6 @@ Partial Public Class Form1
                         vent3.Visible = False
                         C3.Visible = False
                         ci3.Visible = False
-                        tsoft3 = 0
                         aviso3.TopMost = False
                         aviso3.Hide()
                         accion.Text = "Fin programa " & np3.Text & " exceso de tiempo"
@@ -597,10 +652,10 @@ Partial Public Class Form1
 
                     If tsoft4 < Int(tp4.Text) * 60 Then
 
+                        If Not vn Then tsoft4 = tsoft4 + 1
                         vn = True
                         vent4.Visible = True
                         vent4.Text = Mid(soft4.Text, 1, 20)
-                        tsoft4 = tsoft4 + 1
                         ci4.Text = (Int(tp4.Text) * 60) - tsoft4
                         If Int(ci4.Text) = 50 Then
                             aviso4.TopMost = True
@@ -619,7 +674,6 @@ Partial Public Class Form1
                         vent4.Visible = False
                         C4.Visible = False
                         ci4.Visible = False
-                        tsoft4 = 0
                         aviso4.TopMost = False
                         aviso4.Hide()
                         accion.Text = "Fin programa " & np4.Text & " exceso de tiempo"
@@ -653,10 +707,10 @@ Partial Public Class Form1
 
                     If tsoft5 < Int(tp5.Text) * 60 Then
 
+                        If Not vn Then tsoft5 = tsoft5 + 1
                         vn = True
                         vent5.Visible = True
                         vent5.Text = Mid(soft5.Text, 1, 20)
-                        tsoft5 = tsoft5 + 1
                         ci5.Text = (Int(tp5.Text) * 60) - tsoft5
                         If Int(ci5.Text) = 50 Then
                             aviso5.TopMost = True
@@ -675,7 +729,6 @@ Partial Public Class Form1
                         vent5.Visible = False
                         C5.Visible = False
                         ci5.Visible = False
-                        tsoft5 = 0
                         aviso5.TopMost = False
                         aviso5.Hide()
                         accion.Text = "Fin programa " & np5.Text & " exceso de tiempo"

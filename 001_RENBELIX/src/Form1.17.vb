@@ -21,12 +21,11 @@ Partial Public Class Form1
 
                     If tsoft6 < (Int(tp6.Text) * 60) Then
 
+                        If Not aver Then tsoft6 = tsoft6 + 1
                         aver = True
 
                         vent6.Visible = True
                         vent6.Text = Mid(soft6.Text, 1, 20)
-
-                        tsoft6 = tsoft6 + 1
 
                         ci6.Text = (Int(tp6.Text) * 60) - tsoft6
 
@@ -54,7 +53,6 @@ Partial Public Class Form1
                         vent6.Visible = False
                         c6.Visible = False
                         ci6.Visible = False
-                        tsoft6 = 0
                         aviso6.TopMost = False
                         aviso6.Hide()
 
@@ -99,12 +97,11 @@ Partial Public Class Form1
 
                     If tsoft7 < (Int(tp7.Text) * 60) Then
 
+                        If Not aver Then tsoft7 = tsoft7 + 1
                         aver = True
 
                         vent7.Visible = True
                         vent7.Text = Mid(soft7.Text, 1, 20)
-
-                        tsoft7 = tsoft7 + 1
 
                         ci7.Text = (Int(tp7.Text) * 60) - tsoft7
 
@@ -132,7 +129,6 @@ Partial Public Class Form1
                         vent7.Visible = False
                         c7.Visible = False
                         ci7.Visible = False
-                        tsoft7 = 0
                         aviso7.TopMost = False
                         aviso7.Hide()
 
@@ -177,12 +173,11 @@ Partial Public Class Form1
 
                     If tsoft8 < (Int(tp8.Text) * 60) Then
 
+                        If Not aver Then tsoft8 = tsoft8 + 1
                         aver = True
 
                         vent8.Visible = True
                         vent8.Text = Mid(soft8.Text, 1, 20)
-
-                        tsoft8 = tsoft8 + 1
 
                         ci8.Text = (Int(tp8.Text) * 60) - tsoft8
 
@@ -210,7 +205,6 @@ Partial Public Class Form1
                         vent8.Visible = False
                         c8.Visible = False
                         ci8.Visible = False
-                        tsoft8 = 0
                         aviso8.TopMost = False
                         aviso8.Hide()
 
@@ -255,12 +249,11 @@ Partial Public Class Form1
 
                     If tsoft9 < (Int(tp9.Text) * 60) Then
 
+                        If Not aver Then tsoft9 = tsoft9 + 1
                         aver = True
 
                         vent9.Visible = True
                         vent9.Text = Mid(soft9.Text, 1, 20)
-
-                        tsoft9 = tsoft9 + 1
 
                         ci9.Text = (Int(tp9.Text) * 60) - tsoft9
 
@@ -288,7 +281,6 @@ Partial Public Class Form1
                         vent9.Visible = False
                         c9.Visible = False
                         ci9.Visible = False
-                        tsoft9 = 0
                         aviso9.TopMost = False
                         aviso9.Hide()
 
@@ -332,12 +324,11 @@ Partial Public Class Form1
 
                     If tsoft10 < (Int(tp10.Text) * 60) Then
 
+                        If Not aver Then tsoft10 = tsoft10 + 1
                         aver = True
 
                         vent10.Visible = True
                         vent10.Text = Mid(soft10.Text, 1, 20)
-
-                        tsoft10 = tsoft10 + 1
 
                         ci10.Text = (Int(tp10.Text) * 60) - tsoft10
 
@@ -365,7 +356,6 @@ Partial Public Class Form1
                         vent10.Visible = False
                         c10.Visible = False
                         ci10.Visible = False
-                        tsoft10 = 0
                         aviso10.TopMost = False
                         aviso10.Hide()
 
@@ -409,12 +399,11 @@ Partial Public Class Form1
 
                     If tsoft11 < (Int(tp11.Text) * 60) Then
 
+                        If Not aver Then tsoft11 = tsoft11 + 1
                         aver = True
 
                         vent11.Visible = True
                         vent11.Text = Mid(soft11.Text, 1, 20)
-
-                        tsoft11 = tsoft11 + 1
 
                         ci11.Text = (Int(tp11.Text) * 60) - tsoft11
 
@@ -443,7 +432,6 @@ Partial Public Class Form1
                         vent11.Visible = False
                         c11.Visible = False
                         ci11.Visible = False
-                        tsoft11 = 0
                         aviso11.TopMost = False
                         aviso11.Hide()
 
@@ -486,12 +474,11 @@ Partial Public Class Form1
 
                     If tsoft12 < (Int(tp12.Text) * 60) Then
 
+                        If Not aver Then tsoft12 = tsoft12 + 1
                         aver = True
 
                         vent12.Visible = True
                         vent12.Text = Mid(soft12.Text, 1, 20)
-
-                        tsoft12 = tsoft12 + 1
 
                         ci12.Text = (Int(tp12.Text) * 60) - tsoft12
 
@@ -520,7 +507,6 @@ Partial Public Class Form1
                         vent12.Visible = False
                         c12.Visible = False
                         ci12.Visible = False
-                        tsoft12 = 0
                         aviso12.TopMost = False
                         aviso12.Hide()
 
@@ -564,12 +550,11 @@ Partial Public Class Form1
 
                     If tsoft13 < (Int(tp13.Text) * 60) Then
 
+                        If Not aver Then tsoft13 = tsoft13 + 1
                         aver = True
 
                         vent13.Visible = True
                         vent13.Text = Mid(soft13.Text, 1, 20)
-
-                        tsoft13 = tsoft13 + 1
 
                         ci13.Text = (Int(tp13.Text) * 60) - tsoft13
 
@@ -598,7 +583,6 @@ Partial Public Class Form1
                         vent13.Visible = False
                         c13.Visible = False
                         ci13.Visible = False
-                        tsoft13 = 0
                         aviso13.TopMost = False
                         aviso13.Hide()
                         accion.Text = "Fin programa " & "" & np13.Text & "" & " exceso de tiempo"
@@ -640,11 +624,10 @@ Partial Public Class Form1
                 Try
 
                     If tsoft14 < (Int(tp14.Text) * 60) Then
+                        If Not aver Then tsoft14 = tsoft14 + 1
                         aver = True
                         vent14.Visible = True
                         vent14.Text = Mid(soft14.Text, 1, 20)
-
-                        tsoft14 = tsoft14 + 1
 
                         ci14.Text = (Int(tp14.Text) * 60) - tsoft14
 
@@ -672,7 +655,6 @@ Partial Public Class Form1
                         vent14.Visible = False
                         c14.Visible = False
                         ci14.Visible = False
-                        tsoft14 = 0
                         aviso14.TopMost = False
                         aviso14.Hide()
                         accion.Text = "Fin programa " & "" & np14.Text & "" & " exceso de tiempo"
@@ -713,11 +695,10 @@ Partial Public Class Form1
                 Try
 
                     If tsoft15 < (Int(tp15.Text) * 60) Then
+                        If Not aver Then tsoft15 = tsoft15 + 1
                         aver = True
                         vent15.Visible = True
                         vent15.Text = Mid(soft15.Text, 1, 20)
-
-                        tsoft15 = tsoft15 + 1
                         ci15.Text = (Int(tp15.Text) * 60) - tsoft15
 
                         If Int(ci15.Text) = 50 Then
@@ -745,7 +726,6 @@ Partial Public Class Form1
                         vent15.Visible = False
                         c15.Visible = False
                         ci15.Visible = False
-                        tsoft15 = 0
                         aviso15.TopMost = False
                         aviso15.Hide()
                         accion.Text = "Fin programa " & "" & np15.Text & "" & " exceso de tiempo"
@@ -787,12 +767,11 @@ Partial Public Class Form1
 
                     If tsoft16 < (Int(tp16.Text) * 60) Then
 
+                        If Not aver Then tsoft16 = tsoft16 + 1
                         aver = True
 
                         vent16.Visible = True
                         vent16.Text = Mid(soft16.Text, 1, 20)
-
-                        tsoft16 = tsoft16 + 1
 
                         ci16.Text = (Int(tp16.Text) * 60) - tsoft16
 
@@ -820,7 +799,6 @@ Partial Public Class Form1
                         vent16.Visible = False
                         c16.Visible = False
                         ci16.Visible = False
-                        tsoft16 = 0
                         aviso16.TopMost = False
                         aviso16.Hide()
 

@@ -287,17 +287,21 @@ Partial Public Class Form1
 #Region "CERRAR PROGRAMAS MANUALMENTE"
 
     ''' <summary>
-    ''' Stops every running process whose name matches np16. One entry is logged per matching
-    ''' process, before its Kill, so two instances give two entries.
+    ''' Stops every running process whose name matches np16. One entry is logged per process
+    ''' killed, so two instances give two entries.
     ''' </summary>
     Private Sub c16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c16.Click
         Try
             For Each proc As Process In Process.GetProcessesByName(np16.Text)
+                ' A copy that cannot be killed is reported and passed over; the others still stop.
+                Try
+                    proc.Kill()
+                Catch
+                    MsgBox("Error " & Err.Description)
+                    Continue For
+                End Try
                 accion.Text = "Fin programa " & np16.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
-                ' If Kill throws, the outer Catch ends the loop. The entry is already logged, any
-                ' remaining instances keep running, and the controls below are not reset.
-                proc.Kill()
                 ' These resets only run inside the loop. When no process matches, nothing is
                 ' logged and c16 and ci16 stay visible.
                 vent16.Visible = False
@@ -316,9 +320,14 @@ Partial Public Class Form1
     Private Sub c6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c6.Click
         Try
             For Each proc As Process In Process.GetProcessesByName(np6.Text)
+                Try
+                    proc.Kill()
+                Catch
+                    MsgBox("Error " & Err.Description)
+                    Continue For
+                End Try
                 accion.Text = "Fin programa " & np6.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
-                proc.Kill()
                 vent6.Visible = False
                 c6.Visible = False
                 tsoft6 = 0
@@ -336,9 +345,14 @@ Partial Public Class Form1
     Private Sub c7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c7.Click
         Try
             For Each proc As Process In Process.GetProcessesByName(np7.Text)
+                Try
+                    proc.Kill()
+                Catch
+                    MsgBox("Error " & Err.Description)
+                    Continue For
+                End Try
                 accion.Text = "Fin programa " & np7.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
-                proc.Kill()
                 vent7.Visible = False
                 c7.Visible = False
                 tsoft7 = 0
@@ -355,9 +369,14 @@ Partial Public Class Form1
     Private Sub c8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c8.Click
         Try
             For Each proc As Process In Process.GetProcessesByName(np8.Text)
+                Try
+                    proc.Kill()
+                Catch
+                    MsgBox("Error " & Err.Description)
+                    Continue For
+                End Try
                 accion.Text = "Fin programa " & np8.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
-                proc.Kill()
                 vent8.Visible = False
                 c8.Visible = False
                 tsoft8 = 0
@@ -374,9 +393,14 @@ Partial Public Class Form1
     Private Sub c9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c9.Click
         Try
             For Each proc As Process In Process.GetProcessesByName(np9.Text)
+                Try
+                    proc.Kill()
+                Catch
+                    MsgBox("Error " & Err.Description)
+                    Continue For
+                End Try
                 accion.Text = "Fin programa " & np9.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
-                proc.Kill()
                 vent9.Visible = False
                 c9.Visible = False
                 tsoft9 = 0
@@ -393,9 +417,14 @@ Partial Public Class Form1
     Private Sub c10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c10.Click
         Try
             For Each proc As Process In Process.GetProcessesByName(np10.Text)
+                Try
+                    proc.Kill()
+                Catch
+                    MsgBox("Error " & Err.Description)
+                    Continue For
+                End Try
                 accion.Text = "Fin programa " & np10.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
-                proc.Kill()
                 vent10.Visible = False
                 c10.Visible = False
                 tsoft10 = 0
@@ -412,9 +441,14 @@ Partial Public Class Form1
     Private Sub c11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c11.Click
         Try
             For Each proc As Process In Process.GetProcessesByName(np11.Text)
+                Try
+                    proc.Kill()
+                Catch
+                    MsgBox("Error " & Err.Description)
+                    Continue For
+                End Try
                 accion.Text = "Fin programa " & np11.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
-                proc.Kill()
                 vent11.Visible = False
                 c11.Visible = False
                 tsoft11 = 0
@@ -431,9 +465,14 @@ Partial Public Class Form1
     Private Sub c12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c12.Click
         Try
             For Each proc As Process In Process.GetProcessesByName(np12.Text)
+                Try
+                    proc.Kill()
+                Catch
+                    MsgBox("Error " & Err.Description)
+                    Continue For
+                End Try
                 accion.Text = "Fin programa " & np12.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
-                proc.Kill()
                 vent12.Visible = False
                 c12.Visible = False
                 tsoft12 = 0
@@ -450,9 +489,14 @@ Partial Public Class Form1
     Private Sub c13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c13.Click
         Try
             For Each proc As Process In Process.GetProcessesByName(np13.Text)
+                Try
+                    proc.Kill()
+                Catch
+                    MsgBox("Error " & Err.Description)
+                    Continue For
+                End Try
                 accion.Text = "Fin programa " & np13.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
-                proc.Kill()
                 vent13.Visible = False
                 c13.Visible = False
                 tsoft13 = 0
@@ -469,9 +513,14 @@ Partial Public Class Form1
     Private Sub c14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c14.Click
         Try
             For Each proc As Process In Process.GetProcessesByName(np14.Text)
+                Try
+                    proc.Kill()
+                Catch
+                    MsgBox("Error " & Err.Description)
+                    Continue For
+                End Try
                 accion.Text = "Fin programa " & np14.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
-                proc.Kill()
                 vent14.Visible = False
                 c14.Visible = False
                 tsoft14 = 0
@@ -488,9 +537,14 @@ Partial Public Class Form1
     Private Sub c15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c15.Click
         Try
             For Each proc As Process In Process.GetProcessesByName(np15.Text)
+                Try
+                    proc.Kill()
+                Catch
+                    MsgBox("Error " & Err.Description)
+                    Continue For
+                End Try
                 accion.Text = "Fin programa " & np15.Text & " manual"
                 anotar_fichaje(textcompro.Text, accion.Text)
-                proc.Kill()
                 vent15.Visible = False
                 c15.Visible = False
                 tsoft15 = 0

@@ -36,18 +36,15 @@ Partial Public Class Form1
                             Form1.sWindowText = Trim(Form1.sWindowText)
 
                             Form1.ComboBox1.Items.Add(Form1.sWindowText)
+                            ' Only a listed window whose title is the watched program's is told.
+                            Form1.Label14.Text = Trim(Form1.Label14.Text)
+                            frmStr = Form1.sWindowText
+                            If frmStr = Form1.Label14.Text Then
+                                MsgBox("si")
+                            End If
                         End If
                     End If
 
-                End If
-                ' This block runs for every visible window, not just listed ones. frmStr may
-                ' therefore hold the text of an earlier window.
-                Form1.Label14.Text = Trim(Form1.Label14.Text)
-                frmStr = Form1.sWindowText
-                If frmStr = Form1.Label14.Text Then
-                    MsgBox("si")
-                Else
-                    MsgBox(frmStr + " - " + Form1.Label14.Text)
                 End If
             End If
 
@@ -92,8 +89,8 @@ Fin:
             MsgBox("Error " & Err.Description)
             Exit Sub
         End Try
-        ' With several matching rows, the last one wins. With none, tvalor keeps whatever it held
-        ' before.
+        ' With several matching rows, the last one wins. With none, tvalor is empty and becomes 0.
+        tvalor = ""
         Do While reader.Read
             tvalor = reader("valor")
 
@@ -161,7 +158,7 @@ Fin:
 
         ' The table is created in schema RENBELIX, but later statements use the bare name. They
         ' depend on the connection's default database being that schema.
-        sql = "CREATE TABLE `RENBELIX`.`" & sql8 & "` (  `id` int(11) NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
+        sql = "CREATE TABLE `RENBELIX`.`" & sql8 & "` (  `id` int(11) NOT NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
 
         Dim conexMysql As MySqlCommand = New MySqlCommand
 

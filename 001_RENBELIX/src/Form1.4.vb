@@ -100,8 +100,8 @@ Partial Public Class Form1
                             soft1.Visible = False
                             Timer5.Enabled = False
                         End If
-                    ' Slots 2 to 16 repeat slot 1, except that read failures are swallowed without
-                    ' any message.
+                    ' Slots 2 to 16 repeat slot 1, except that a failure to read soft_simpel is
+                    ' swallowed without any message.
                     Case 2
                         soft2.Text = Resultado.Item("nombre")
                         If Not (soft2.Text = "") Then
@@ -120,7 +120,7 @@ Partial Public Class Form1
 
                                 End Try
                             Catch ex As Exception
-
+                                MsgBox(" 1 -" & ex.ToString)
                             End Try
 
 
@@ -155,7 +155,7 @@ Partial Public Class Form1
                                 End Try
 
                             Catch es As Exception
-
+                                MsgBox(" 1 -" & es.ToString)
                             End Try
 
 
@@ -189,7 +189,7 @@ Partial Public Class Form1
 
 
                             Catch ess As Exception
-
+                                MsgBox(" 1 -" & ess.ToString)
                             End Try
 
 
@@ -223,7 +223,7 @@ Partial Public Class Form1
                                 End Try
 
                             Catch exoo As Exception
-
+                                MsgBox(" 1 -" & exoo.ToString)
                             End Try
 
 
@@ -257,7 +257,7 @@ Partial Public Class Form1
 
 
                             Catch exe As Exception
-
+                                MsgBox(" 1 -" & exe.ToString)
                             End Try
 
 
@@ -287,7 +287,7 @@ Partial Public Class Form1
                                 End Try
 
                             Catch exo As Exception
-
+                                MsgBox(" 1 -" & exo.ToString)
                             End Try
 
 
@@ -316,7 +316,7 @@ Partial Public Class Form1
 
                                 End Try
                             Catch ezi As Exception
-
+                                MsgBox(" 1 -" & ezi.ToString)
                             End Try
 
 
@@ -346,7 +346,7 @@ Partial Public Class Form1
                                 End Try
 
                             Catch exo As Exception
-
+                                MsgBox(" 1 -" & exo.ToString)
                             End Try
 
 
@@ -376,7 +376,7 @@ Partial Public Class Form1
                                 End Try
 
                             Catch exi As Exception
-
+                                MsgBox(" 1 -" & exi.ToString)
                             End Try
 
 
@@ -407,7 +407,7 @@ Partial Public Class Form1
 
 
                             Catch oem As Exception
-
+                                MsgBox(" 1 -" & oem.ToString)
                             End Try
 
 
@@ -438,7 +438,7 @@ Partial Public Class Form1
 
 
                             Catch exoo As Exception
-
+                                MsgBox(" 1 -" & exoo.ToString)
                             End Try
 
 
@@ -468,7 +468,7 @@ Partial Public Class Form1
                                 End Try
 
                             Catch exit_ As Exception
-
+                                MsgBox(" 1 -" & exit_.ToString)
                             End Try
 
 
@@ -499,7 +499,7 @@ Partial Public Class Form1
 
 
                             Catch exit_ As Exception
-
+                                MsgBox(" 1 -" & exit_.ToString)
                             End Try
 
 
@@ -530,7 +530,7 @@ Partial Public Class Form1
                                 End Try
 
                             Catch exit_ As Exception
-
+                                MsgBox(" 1 -" & exit_.ToString)
                             End Try
 
 
@@ -560,7 +560,7 @@ Partial Public Class Form1
                                 End Try
 
                             Catch exit_ As Exception
-
+                                MsgBox(" 1 -" & exit_.ToString)
                             End Try
 
 

@@ -22,6 +22,7 @@ Partial Public Class Form1
             dr = comm.ExecuteReader
         Catch
             ' If the query fails, the department code field keeps its current text.
+            DBCon.Close()
             Exit Sub
         End Try
 

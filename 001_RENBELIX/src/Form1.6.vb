@@ -484,13 +484,14 @@ no_mas:
                     comando.CommandType = CommandType.Text
                     comando.Connection = DBCon
 
+                    DBCon.Open()
                     Dim result As Integer
                     result = comando.ExecuteNonQuery()
-                    ' Each step stores versionbd in configuration row 4, not its own step version.
-                    ' Steps 1.12 and 1.13 then jump straight to 3, so the later steps are not
-                    ' reached in that start.
-                    UPDATE_CONFIGURACION(versionbd, 4)
-                    GoTo 3
+                    ' Each step stores the version it reached in configuration row 4 and goes on
+                    ' with the next step, so a step that fails is retried at the next start.
+                    bdnec = "1.13"
+                    UPDATE_CONFIGURACION(bdnec, 4)
+                    GoTo 2
 
                 Case "1.13"
 
@@ -501,6 +502,7 @@ no_mas:
                     comando.Connection = DBCon
 
 
+                    DBCon.Open()
                     Dim result As Integer
                     result = comando.ExecuteNonQuery()
 
@@ -513,8 +515,9 @@ no_mas:
                     result = comando.ExecuteNonQuery()
 
 
-                    UPDATE_CONFIGURACION(versionbd, 4)
-                    GoTo 3
+                    bdnec = "1.14"
+                    UPDATE_CONFIGURACION(bdnec, 4)
+                    GoTo 2
 
 
                 Case "1.14"
@@ -525,11 +528,12 @@ no_mas:
                     comando.CommandType = CommandType.Text
                     comando.Connection = DBCon
 
+                    DBCon.Open()
                     Dim result As Integer
                     result = comando.ExecuteNonQuery()
 
                     bdnec = "1.15"
-                    UPDATE_CONFIGURACION(versionbd, 4)
+                    UPDATE_CONFIGURACION(bdnec, 4)
                     GoTo 2
 
 
@@ -540,23 +544,25 @@ no_mas:
                     comando.CommandType = CommandType.Text
                     comando.Connection = DBCon
 
+                    DBCon.Open()
                     Dim result As Integer
                     result = comando.ExecuteNonQuery()
 
 
                     bdnec = "1.16"
-                    UPDATE_CONFIGURACION(versionbd, 4)
+                    UPDATE_CONFIGURACION(bdnec, 4)
                     GoTo 2
 
                 Case "1.16"
 
                     ' The table is created with only the id key, and each column is added by a
                     ' separate ALTER, in the same style as the other steps.
-                    Dim sSql As String = "CREATE TABLE `RENBELIX`.`fichajes` (  `id` int(11) NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
+                    Dim sSql As String = "CREATE TABLE `RENBELIX`.`fichajes` (  `id` int(11) NOT NULL AUTO_INCREMENT,  PRIMARY KEY (`id`)) ENGINE=InnoDB;"
                     Dim comando As New MySqlCommand
                     comando.CommandText = sSql
                     comando.CommandType = CommandType.Text
                     comando.Connection = DBCon
+                    DBCon.Open()
                     Dim result As Integer
                     result = comando.ExecuteNonQuery()
 
@@ -603,7 +609,7 @@ no_mas:
                     result = comando.ExecuteNonQuery()
 
                     bdnec = "1.17"
-                    UPDATE_CONFIGURACION(versionbd, 4)
+                    UPDATE_CONFIGURACION(bdnec, 4)
                     GoTo 2
 
                 ' The connection is closed and reopened before these changes and closed again

@@ -138,6 +138,14 @@ Partial Public Class Form1
                 GroupBox8.Visible = True
                 est_Sis.Text = "Sistema Desbloqueado Administracion: Logeado: " + textcompro2.Text
             Else
+                ' A user who is not an administrator gets none of the administration a previous
+                ' login showed.
+                GroupBox6.Visible = False
+                ConfiguracionToolStripMenuItem.Visible = False
+                BaseDeDatosToolStripMenuItem.Visible = False
+                FichajesToolStripMenuItem.Visible = False
+                UsuariosToolStripMenuItem.Visible = False
+                GroupBox8.Visible = False
                 est_Sis.Text = "Sistema Desbloqueado: Logeado: " + textcompro2.Text
             End If
             Button2.Enabled = True
@@ -397,7 +405,7 @@ Partial Public Class Form1
         End While
         rlogin = Nothing
         DBCon.Close()
-        altausuario.horarioALTA.SelectedIndex = 1
+        altausuario.horarioALTA.SelectedIndex = Math.Min(1, altausuario.horarioALTA.Items.Count - 1)
     End Sub
     Sub ultid()
         Dim rlogin As IDataReader

@@ -68,8 +68,8 @@ Partial Public Class Form1
     ''' selection.
     ''' </summary>
     Public selectedIndex As Integer
-    Private Declare Function WindowFromPoint Lib "user32" (ByVal xPoint As Long, ByVal yPoint As Long) As Long
-    Private Declare Function GetCursorPos Lib "user32" (ByVal lpPoint As POINTAPI) As Long
+    Private Declare Function WindowFromPoint Lib "user32" (ByVal Point As POINTAPI) As Integer
+    Private Declare Function GetCursorPos Lib "user32" (ByRef lpPoint As POINTAPI) As Integer
     ''' <summary>
     ''' lpClassName must be pre-filled to nMaxCount characters, for example Space(256) with
     ''' nMaxCount 256. At most 255 characters come back, and the return value says how many.

@@ -223,7 +223,7 @@ Module NSDK
 
     End Function
 
-    Function NDSK_BioMaxFP2NSearchFP(ByVal sUserFP As String, ByVal sUserFIR As String) As Byte
+    Function NDSK_BioMaxFP2NSearchFP(ByVal sUserFP As String, ByRef sUserFIR As String) As Byte
 
         ' variables ---------------------------------------------------------------------------------
 
@@ -309,7 +309,7 @@ Module NSDK
             NDSK_GetHuella = objExtraction.TextEncodeFIR
         End If
     End Function
-    Function NDSK_GetHuellaHV(ByVal vMinutiae1 As Integer, ByVal vMinutiae2 As Integer) As Byte
+    Function NDSK_GetHuellaHV(ByRef vMinutiae1 As Integer, ByRef vMinutiae2 As Integer) As Byte
         ' variables --------------------------------------------
 
         Dim my_FIR_Enroll As String

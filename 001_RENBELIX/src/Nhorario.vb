@@ -100,11 +100,9 @@ Public Class Nhorario
     End Sub
 
     ''' <summary>
-    ''' MaskInputRejected fires when a typed character does not fit the mask, not when focus leaves.
-    ''' So these checks run on a rejected keystroke, against the text as it was before that
-    ''' character.
+    ''' Same checks as hentr1_0_Validating, for Wednesday.
     ''' </summary>
-    Private Sub hentr1_2_MaskInputRejected(ByVal sender As Object, ByVal e As System.Windows.Forms.MaskInputRejectedEventArgs) Handles hentr1_2.MaskInputRejected
+    Private Sub hentr1_2_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hentr1_2.Validating
         Dim t As Integer
 
         If IsDate(hentr1_2.Text) = False Then
@@ -128,9 +126,9 @@ Public Class Nhorario
     End Sub
 
     ''' <summary>
-    ''' Same rejected-keystroke timing as hentr1_2, for Thursday.
+    ''' Same checks as hentr1_0_Validating, for Thursday.
     ''' </summary>
-    Private Sub hentr1_3_MaskInputRejected(ByVal sender As Object, ByVal e As System.Windows.Forms.MaskInputRejectedEventArgs) Handles hentr1_3.MaskInputRejected
+    Private Sub hentr1_3_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hentr1_3.Validating
         Dim t As Integer
 
         If IsDate(hentr1_3.Text) = False Then
@@ -155,9 +153,9 @@ Public Class Nhorario
     End Sub
 
     ''' <summary>
-    ''' Same rejected-keystroke timing as hentr1_2, for Friday.
+    ''' Same checks as hentr1_0_Validating, for Friday.
     ''' </summary>
-    Private Sub hentr1_4_MaskInputRejected(ByVal sender As Object, ByVal e As System.Windows.Forms.MaskInputRejectedEventArgs) Handles hentr1_4.MaskInputRejected
+    Private Sub hentr1_4_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hentr1_4.Validating
         Dim t As Integer
 
         If IsDate(hentr1_4.Text) = False Then
@@ -182,9 +180,9 @@ Public Class Nhorario
     End Sub
 
     ''' <summary>
-    ''' Same rejected-keystroke timing as hentr1_2, for Saturday.
+    ''' Same checks as hentr1_0_Validating, for Saturday.
     ''' </summary>
-    Private Sub hentr1_5_MaskInputRejected(ByVal sender As Object, ByVal e As System.Windows.Forms.MaskInputRejectedEventArgs) Handles hentr1_5.MaskInputRejected
+    Private Sub hentr1_5_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hentr1_5.Validating
         Dim t As Integer
 
         If IsDate(hentr1_5.Text) = False Then
@@ -209,9 +207,9 @@ Public Class Nhorario
         End If
     End Sub
     ''' <summary>
-    ''' Same rejected-keystroke timing as hentr1_2, for Sunday.
+    ''' Same checks as hentr1_0_Validating, for Sunday.
     ''' </summary>
-    Private Sub hentr1_6_MaskInputRejected(ByVal sender As Object, ByVal e As System.Windows.Forms.MaskInputRejectedEventArgs) Handles hentr1_6.MaskInputRejected
+    Private Sub hentr1_6_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hentr1_6.Validating
         Dim t As Integer
 
         If IsDate(hentr1_6.Text) = False Then
@@ -253,10 +251,8 @@ Public Class Nhorario
         Else
 
         End If
-        ' The exit-versus-entry check here is gated on the second-session exit having left
-        ' "00:00", not on this box. While that field is unset, the first-session order goes
-        ' unchecked from this handler.
-        If hsal2_0.Text <> "00:00" Then
+        ' The exit-versus-entry check runs once this exit has left "00:00".
+        If hsal1_0.Text <> "00:00" Then
             If hsal1_0.Text < hentr1_0.Text Then
                 MsgBox(" Error , hora salida anterior a hora de entrada")
 
@@ -265,9 +261,9 @@ Public Class Nhorario
 
         End If
 
-        ' There is no "00:00" guard here. While the second-session entry is still "00:00", any
-        ' exit later than midnight warns: "13:00" > "00:00".
-        If hsal1_0.Text > hentr2_0.Text Then
+        ' A second-session entry still at "00:00" is not entered yet, so a day with one session
+        ' does not warn.
+        If hentr2_0.Text <> "00:00" AndAlso hsal1_0.Text > hentr2_0.Text Then
             MsgBox(" Error , hora entrada 2º turno anterior a la hora de salida del 1º turno")
 
         End If
@@ -291,7 +287,7 @@ Public Class Nhorario
         Else
 
         End If
-        If hsal2_1.Text <> "00:00" Then
+        If hsal1_1.Text <> "00:00" Then
 
             If hsal1_1.Text < hentr1_1.Text Then
                 MsgBox(" Error , hora salida anterior a hora de entrada")
@@ -303,7 +299,7 @@ Public Class Nhorario
 
         ' Text order again. "14:00" > "13:30" warns, because the second session would start before
         ' the first ends.
-        If hsal1_1.Text > hentr2_1.Text Then
+        If hentr2_1.Text <> "00:00" AndAlso hsal1_1.Text > hentr2_1.Text Then
             MsgBox(" Error , hora entrada 2º turno anterior a la hora de salida del 1º turno")
 
         End If
@@ -325,7 +321,7 @@ Public Class Nhorario
         Else
 
         End If
-        If hsal2_2.Text <> "00:00" Then
+        If hsal1_2.Text <> "00:00" Then
 
             If hsal1_2.Text < hentr1_2.Text Then
                 MsgBox(" Error , hora salida anterior a hora de entrada")
@@ -335,7 +331,7 @@ Public Class Nhorario
 
         End If
 
-        If hsal1_2.Text > hentr2_2.Text Then
+        If hentr2_2.Text <> "00:00" AndAlso hsal1_2.Text > hentr2_2.Text Then
             MsgBox(" Error , hora entrada 2º turno anterior a la hora de salida del 1º turno")
 
         End If
@@ -359,7 +355,7 @@ Public Class Nhorario
 
 
         End If
-        If hsal2_5.Text <> "00:00" Then
+        If hsal1_5.Text <> "00:00" Then
             If hsal1_5.Text < hentr1_5.Text Then
                 MsgBox(" Error , hora salida anterior a hora de entrada")
 
@@ -368,9 +364,7 @@ Public Class Nhorario
 
         End If
 
-        ' Without a guard, an unset "00:00" second-session entry makes this warn for any real exit
-        ' time.
-        If hsal1_5.Text > hentr2_5.Text Then
+        If hentr2_5.Text <> "00:00" AndAlso hsal1_5.Text > hentr2_5.Text Then
             MsgBox(" Error , hora entrada 2º turno anterior a la hora de salida del 1º turno")
 
         End If
@@ -394,7 +388,7 @@ Public Class Nhorario
 
         End If
 
-        If hsal2_4.Text <> "00:00" Then
+        If hsal1_4.Text <> "00:00" Then
             If hsal1_4.Text < hentr1_4.Text Then
                 MsgBox(" Error , hora salida anterior a hora de entrada")
 
@@ -402,7 +396,7 @@ Public Class Nhorario
         Else
 
         End If
-        If hsal1_4.Text > hentr2_4.Text Then
+        If hentr2_4.Text <> "00:00" AndAlso hsal1_4.Text > hentr2_4.Text Then
             MsgBox(" Error , hora entrada 2º turno anterior a la hora de salida del 1º turno")
 
         End If
@@ -426,7 +420,7 @@ Public Class Nhorario
 
 
         End If
-        If hsal2_3.Text <> "00:00" Then
+        If hsal1_3.Text <> "00:00" Then
             If hsal1_3.Text < hentr1_3.Text Then
                 MsgBox(" Error , hora salida anterior a hora de entrada")
 
@@ -434,7 +428,7 @@ Public Class Nhorario
         Else
 
         End If
-        If hsal1_3.Text > hentr2_3.Text Then
+        If hentr2_3.Text <> "00:00" AndAlso hsal1_3.Text > hentr2_3.Text Then
             MsgBox(" Error , hora entrada 2º turno anterior a la hora de salida del 1º turno")
 
         End If
@@ -461,7 +455,7 @@ Public Class Nhorario
         Else
 
         End If
-        If hsal2_6.Text <> "00:00" Then
+        If hsal1_6.Text <> "00:00" Then
 
             If hsal1_6.Text < hentr1_6.Text Then
                 MsgBox(" Error , hora salida anterior a hora de entrada")
@@ -471,7 +465,7 @@ Public Class Nhorario
 
         End If
 
-        If hsal1_6.Text > hentr2_6.Text Then
+        If hentr2_6.Text <> "00:00" AndAlso hsal1_6.Text > hentr2_6.Text Then
             MsgBox(" Error , hora entrada 2º turno anterior a la hora de salida del 1º turno")
 
         End If
@@ -735,9 +729,9 @@ Public Class Nhorario
     End Sub
 
     ''' <summary>
-    ''' These checks run on a rejected keystroke rather than on leaving the box, as with hentr1_2.
+    ''' Same checks as hsal2_0_Validating, for Thursday.
     ''' </summary>
-    Private Sub hsal2_3_MaskInputRejected(ByVal sender As Object, ByVal e As System.Windows.Forms.MaskInputRejectedEventArgs) Handles hsal2_3.MaskInputRejected
+    Private Sub hsal2_3_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hsal2_3.Validating
         Dim t As Integer
 
         If IsDate(hsal2_3.Text) = False Then
@@ -755,9 +749,9 @@ Public Class Nhorario
     End Sub
 
     ''' <summary>
-    ''' Rejected-keystroke timing, as with hsal2_3, for Friday.
+    ''' Same checks as hsal2_0_Validating, for Friday.
     ''' </summary>
-    Private Sub hsal2_4_MaskInputRejected(ByVal sender As Object, ByVal e As System.Windows.Forms.MaskInputRejectedEventArgs) Handles hsal2_4.MaskInputRejected
+    Private Sub hsal2_4_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hsal2_4.Validating
         Dim t As Integer
 
         If IsDate(hsal2_4.Text) = False Then
@@ -775,9 +769,9 @@ Public Class Nhorario
     End Sub
 
     ''' <summary>
-    ''' Rejected-keystroke timing, as with hsal2_3, for Saturday.
+    ''' Same checks as hsal2_0_Validating, for Saturday.
     ''' </summary>
-    Private Sub hsal2_5_MaskInputRejected(ByVal sender As Object, ByVal e As System.Windows.Forms.MaskInputRejectedEventArgs) Handles hsal2_5.MaskInputRejected
+    Private Sub hsal2_5_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hsal2_5.Validating
         Dim t As Integer
 
         If IsDate(hsal2_5.Text) = False Then
@@ -795,9 +789,9 @@ Public Class Nhorario
     End Sub
 
     ''' <summary>
-    ''' Rejected-keystroke timing, as with hsal2_3, for Sunday.
+    ''' Same checks as hsal2_0_Validating, for Sunday.
     ''' </summary>
-    Private Sub hsal2_6_MaskInputRejected(ByVal sender As Object, ByVal e As System.Windows.Forms.MaskInputRejectedEventArgs) Handles hsal2_6.MaskInputRejected
+    Private Sub hsal2_6_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hsal2_6.Validating
         Dim t As Integer
 
         If IsDate(hsal2_6.Text) = False Then

@@ -33,6 +33,8 @@ Public Class confisoftware
     ''' </summary>
     Private Sub DataGrid2_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGrid2.CellClick
         Dim str3 As String
+        ' The column header row (-1) and the empty new row at the bottom hold no record.
+        If e.RowIndex < 0 OrElse Me.DataGrid2.Rows(e.RowIndex).IsNewRow Then Exit Sub
         Dim row As Object = Me.DataGrid2.Rows(e.RowIndex).Cells(0).Value
         ' The shared connection is closed first so that Open always starts from a closed state.
         If Form1.DBCon IsNot Nothing Then
@@ -89,17 +91,21 @@ Public Class confisoftware
                     guardep.Enabled = True
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
+                    Form1.DBCon.Close()
                     Exit Sub
                 End Try
 
             End While
         Catch
+            MsgBox("Error " & Err.Description)
         End Try
         Form1.DBCon.Close()
     End Sub
 
     Private Sub DataGrid2_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGrid2.CellContentClick
         Dim str3 As String
+        ' The column header row (-1) and the empty new row at the bottom hold no record.
+        If e.RowIndex < 0 OrElse Me.DataGrid2.Rows(e.RowIndex).IsNewRow Then Exit Sub
         Dim row As Object = Me.DataGrid2.Rows(e.RowIndex).Cells(0).Value
         If Form1.DBCon IsNot Nothing Then
             Form1.DBCon.Close()
@@ -143,11 +149,13 @@ Public Class confisoftware
                     guardep.Enabled = True
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
+                    Form1.DBCon.Close()
                     Exit Sub
                 End Try
 
             End While
         Catch
+            MsgBox("Error " & Err.Description)
         End Try
         Form1.DBCon.Close()
     End Sub
@@ -193,6 +201,8 @@ Public Class confisoftware
 
     Private Sub DataGrid2_CellContentDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGrid2.CellContentDoubleClick
         Dim str2 As String
+        ' The column header row (-1) and the empty new row at the bottom hold no record.
+        If e.RowIndex < 0 OrElse Me.DataGrid2.Rows(e.RowIndex).IsNewRow Then Exit Sub
         Dim row As Object = Me.DataGrid2.Rows(e.RowIndex).Cells(0).Value
         If Form1.DBCon IsNot Nothing Then
             Form1.DBCon.Close()
@@ -236,11 +246,13 @@ Public Class confisoftware
                     guardep.Enabled = True
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
+                    Form1.DBCon.Close()
                     Exit Sub
                 End Try
 
             End While
         Catch
+            MsgBox("Error " & Err.Description)
         End Try
         Form1.DBCon.Close()
 
@@ -248,6 +260,8 @@ Public Class confisoftware
 
     Private Sub DataGrid2_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGrid2.CellDoubleClick
         Dim str2 As String
+        ' The column header row (-1) and the empty new row at the bottom hold no record.
+        If e.RowIndex < 0 OrElse Me.DataGrid2.Rows(e.RowIndex).IsNewRow Then Exit Sub
         Dim row As Object = Me.DataGrid2.Rows(e.RowIndex).Cells(0).Value
         If Form1.DBCon IsNot Nothing Then
             Form1.DBCon.Close()
@@ -291,11 +305,13 @@ Public Class confisoftware
                     guardep.Enabled = True
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
+                    Form1.DBCon.Close()
                     Exit Sub
                 End Try
 
             End While
         Catch
+            MsgBox("Error " & Err.Description)
         End Try
         Form1.DBCon.Close()
     End Sub
@@ -305,9 +321,10 @@ Public Class confisoftware
         ' default.
         OpenFileDialog1.Filter = "Archivos exe|*.exe|Archivos com|*.com|Archivos bat|*.bat"
 
-        OpenFileDialog1.ShowDialog()
+        ' A cancelled dialog leaves the box as it was.
+        Dim elegido As DialogResult = OpenFileDialog1.ShowDialog()
         Try
-            TextBox1.Text = OpenFileDialog1.FileName
+            If elegido = DialogResult.OK Then TextBox1.Text = OpenFileDialog1.FileName
         Catch ex As Exception
             MsgBox("No se cargo la imagen")
         End Try
@@ -321,9 +338,10 @@ Public Class confisoftware
     Private Sub Button4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button4.Click
         OpenFileDialog1.Filter = "Archivos exe|*.exe|Archivos com|*.com|Archivos bat|*.bat"
 
-        OpenFileDialog1.ShowDialog()
+        ' A cancelled dialog leaves the box as it was.
+        Dim elegido As DialogResult = OpenFileDialog1.ShowDialog()
         Try
-            TextBox2.Text = OpenFileDialog1.FileName
+            If elegido = DialogResult.OK Then TextBox2.Text = OpenFileDialog1.FileName
         Catch ex As Exception
             MsgBox("No se cargo la imagen")
         End Try

@@ -60,9 +60,9 @@ Public Class listhorarios
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
-        ' Index 0 counts as "no schedule chosen", so the first combo entry never opens. The index
-        ' itself is the schedule number passed on.
-        If snhorario.SelectedIndex <> 0 Then
+        ' Index 0 (the placeholder) and -1 count as "no schedule chosen". The index itself is the
+        ' schedule number passed on.
+        If snhorario.SelectedIndex > 0 Then
             Form1.showdatahorarios(snhorario.SelectedIndex)
             Numnhorario.Text = snhorario.SelectedIndex
             GroupBox2.Visible = True

@@ -202,8 +202,7 @@ Public Class listusu
 
         Activo.Checked = False
 
-        ' The connection is closed before reopening because a previous lookup can return from
-        ' inside the read loop with the connection still open.
+        ' The connection is closed before reopening because another caller may have left it open.
         If Form1.DBCon IsNot Nothing Then
             Form1.DBCon.Close()
         End If
@@ -218,8 +217,8 @@ Public Class listusu
         Command.Parameters.AddWithValue("@id", Str(selectedValue))
         Command.CommandType = CommandType.Text
         dr = Command.ExecuteReader()
-        ' ID is expected to match one row. The first row read fills the fields and the handler
-        ' returns at once.
+        ' ID is expected to match one row. The first row read fills the fields and the loop ends
+        ' at once.
         While dr.Read()
             cod.Text = dr("id")
             nombre.Text = dr("nombre")
@@ -250,6 +249,14 @@ Public Class listusu
                 min_max.Text = dr("min_max")
             Catch
             End Try
+            ' Schedule, department and section are stored as list positions; a value outside a
+            ' list leaves the rest at the positions set above.
+            Try
+                horario.SelectedIndex = dr("horario")
+                departamento.SelectedIndex = dr("departamento")
+                seccion.SelectedIndex = dr("seccion")
+            Catch
+            End Try
             ' Only the value 1 marks an administrator; every other value clears the box.
             If esadmin = 1 Then
                 CheckBox2.Checked = True
@@ -270,9 +277,9 @@ Public Class listusu
 
             End If
 
-            Exit Sub
+            Exit While
         End While
-        ' Reached only when no row matched, leaving every field cleared.
+        ' When no row matched, every field stays cleared.
         Form1.DBCon.Close()
     End Sub
 
@@ -339,6 +346,14 @@ Public Class listusu
                 min_max.Text = dr("min_max")
             Catch
             End Try
+            ' Schedule, department and section are stored as list positions; a value outside a
+            ' list leaves the rest at the positions set above.
+            Try
+                horario.SelectedIndex = dr("horario")
+                departamento.SelectedIndex = dr("departamento")
+                seccion.SelectedIndex = dr("seccion")
+            Catch
+            End Try
             If esadmin = 1 Then
                 CheckBox2.Checked = True
 
@@ -357,7 +372,7 @@ Public Class listusu
 
             End If
 
-            Exit Sub
+            Exit While
         End While
         Form1.DBCon.Close()
     End Sub
@@ -425,6 +440,14 @@ Public Class listusu
                 min_max.Text = dr("min_max")
             Catch
             End Try
+            ' Schedule, department and section are stored as list positions; a value outside a
+            ' list leaves the rest at the positions set above.
+            Try
+                horario.SelectedIndex = dr("horario")
+                departamento.SelectedIndex = dr("departamento")
+                seccion.SelectedIndex = dr("seccion")
+            Catch
+            End Try
             If esadmin = 1 Then
                 CheckBox2.Checked = True
 
@@ -442,7 +465,7 @@ Public Class listusu
                 Activo.Checked = False
 
             End If
-            Exit Sub
+            Exit While
         End While
         Form1.DBCon.Close()
     End Sub
@@ -510,6 +533,14 @@ Public Class listusu
                 min_max.Text = dr("min_max")
             Catch
             End Try
+            ' Schedule, department and section are stored as list positions; a value outside a
+            ' list leaves the rest at the positions set above.
+            Try
+                horario.SelectedIndex = dr("horario")
+                departamento.SelectedIndex = dr("departamento")
+                seccion.SelectedIndex = dr("seccion")
+            Catch
+            End Try
             If esadmin = 1 Then
                 CheckBox2.Checked = True
 
@@ -529,7 +560,7 @@ Public Class listusu
 
             End If
 
-            Exit Sub
+            Exit While
         End While
         Form1.DBCon.Close()
     End Sub

@@ -49,6 +49,8 @@ Public Class secciones
 
     Private Sub DataGrid3_CellContentDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGrid3.CellContentDoubleClick
         Dim bah As Object
+        ' The column header row (-1) and the empty new row at the bottom hold no record.
+        If e.RowIndex < 0 OrElse DataGrid3.Rows(e.RowIndex).IsNewRow Then Exit Sub
         bah = DataGrid3.Rows(e.RowIndex).Cells(0).Value
         ' Closing first lets Open succeed even when a previous Exit Sub left the connection open.
         If Form1.DBCon Is Nothing = False Then Form1.DBCon.Close()
@@ -77,10 +79,12 @@ Public Class secciones
 
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
+                    Form1.DBCon.Close()
                     Exit Sub
                 End Try
             End While
         Catch
+            MsgBox("Error " & Err.Description)
         End Try
 
 

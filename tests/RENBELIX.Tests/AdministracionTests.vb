@@ -333,13 +333,13 @@ Public Class AdministracionTests
     End Sub
 
     <Theory>
-    <InlineData("SalirYApagar", "shutdown.exe -s -f -t 00 -")>
+    <InlineData("SalirYApagar", "shutdown.exe -s -f -t 00")>
     <InlineData("SalirYReiniciar", "shutdown.exe -r -f -t 00")>
     Public Sub SalirConfirmadoLlamaAShutdownYTermina(ByVal escenario As String, ByVal llamada As String)
         Dim carpeta = CopiaDeLaCarpeta(sinAjustes:=False)
         File.Delete(Path.Combine(carpeta, "stub-calls.log"))
         Assert.NotEqual(SinEnd, EnHijo(escenario, carpeta))
-        Assert.Contains(llamada, File.ReadAllText(Path.Combine(carpeta, "stub-calls.log")))
+        Assert.EndsWith(" " & llamada, File.ReadAllText(Path.Combine(carpeta, "stub-calls.log")).TrimEnd())
     End Sub
 
 End Class

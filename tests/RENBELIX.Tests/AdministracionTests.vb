@@ -130,20 +130,30 @@ Public Class AdministracionTests
 
     <Fact>
     Public Sub ArranqueActualizaLaBaseDesdeLaVersionDeLaFila4()
-        Dim columnas = "SELECT COUNT(*) FROM information_schema.columns WHERE table_schema = 'renbelix' AND column_name IN ('usu_simpel', 'pass_simpel', 'soft_simpel')"
-        Consulta("ALTER TABLE RENBELIX.USUARIOS DROP COLUMN usu_simpel, DROP COLUMN pass_simpel")
-        Consulta("ALTER TABLE RENBELIX.CONFIsoftware DROP COLUMN soft_simpel")
-        Consulta("UPDATE RENBELIX.CONFIGURACION SET valor = @p0 WHERE id = 4", "1.17")
+        ' a database of version 1.12: the tables kept aside, then without what steps 1.12 to 1.17 add
+        Dim tablas = {"incidencias", "CONFIsoftware", "USUARIOS", "fichajes"}
+        For Each t In tablas
+            Consulta("RENAME TABLE RENBELIX." & t & " TO RENBELIX.copia_" & t)
+            Consulta("CREATE TABLE RENBELIX." & t & " LIKE RENBELIX.copia_" & t)
+        Next
+        Consulta("ALTER TABLE RENBELIX.incidencias DROP COLUMN nombre_incidencia")
+        Consulta("ALTER TABLE RENBELIX.CONFIsoftware DROP COLUMN nombre_proceso, DROP COLUMN min_max, DROP COLUMN soft_simpel")
+        Consulta("ALTER TABLE RENBELIX.USUARIOS DROP COLUMN Administrador, DROP COLUMN min_max, DROP COLUMN usu_simpel, DROP COLUMN pass_simpel")
+        Consulta("DROP TABLE RENBELIX.fichajes")
+        Consulta("UPDATE RENBELIX.CONFIGURACION SET valor = @p0 WHERE id = 4", "1.12")
         Try
             Dim e = Estado(CopiaDeLaCarpeta(sinAjustes:=False))
-            Assert.Equal("Base Datos version 1.17 - Ok", e("checkbd"))
-            Assert.Equal(3L, CLng(Consulta(columnas).Rows(0)(0)))
+            Assert.Equal("Base Datos version 1.12 - Ok", e("checkbd"))
+            ' every step ran: the tables have all the columns of the ones kept aside
+            Dim columnas = Function(prefijo As String) Consulta("SELECT COUNT(*) FROM information_schema.columns WHERE table_schema = 'renbelix' AND table_name IN (" & String.Join(", ", tablas.Select(Function(t) "'" & prefijo & t.ToLower() & "'")) & ")").Rows(0)(0)
+            Assert.Equal(columnas("copia_"), columnas(""))
             Assert.Equal("1.18b", Consulta("SELECT valor FROM RENBELIX.CONFIGURACION WHERE id = 4").Rows(0)(0))
         Finally
             Consulta("UPDATE RENBELIX.CONFIGURACION SET valor = @p0 WHERE id = 4", "1.18")
-            ' the re-added columns of existing rows back to what the program writes for them
-            Consulta("UPDATE RENBELIX.CONFIsoftware SET soft_simpel = '0' WHERE soft_simpel IS NULL")
-            Consulta("UPDATE RENBELIX.USUARIOS SET usu_simpel = '', pass_simpel = '' WHERE usu_simpel IS NULL")
+            For Each t In tablas
+                Consulta("DROP TABLE IF EXISTS RENBELIX." & t)
+                Consulta("RENAME TABLE RENBELIX.copia_" & t & " TO RENBELIX." & t)
+            Next
         End Try
     End Sub
 

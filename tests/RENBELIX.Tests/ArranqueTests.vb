@@ -29,6 +29,9 @@ Public Class ArranqueTests
         Assert.NotEqual(SinEnd, arranque.SalidaPrimerArranque)
         Assert.Contains("shutdown.exe -r -f -t 00", File.ReadAllText(Path.Combine(arranque.Carpeta, "stub-calls.log")))
         Assert.True(File.Exists(Path.Combine(arranque.Carpeta, "c:\infoRENBELIX\configuracion\pass.dp")))
+        ' the settings CrearBD set are saved before its End
+        Dim ajustes = Directory.GetFiles(Path.Combine(arranque.Carpeta, ".local"), "user.config", SearchOption.AllDirectories).Single()
+        Assert.Contains("<value>" & ClaveBD & "</value>", File.ReadAllText(ajustes))
         Assert.Equal(1, Consulta("SELECT 1 FROM information_schema.schemata WHERE schema_name = 'renbelix'").Rows.Count)
     End Sub
 

@@ -132,6 +132,20 @@ Public Class GestionTests
     End Sub
 
     <Fact>
+    Public Sub NuevoUsuarioAbreSinHorarios()
+        Consulta("RENAME TABLE renbelix.horarios TO renbelix.copia_horarios")
+        Consulta("CREATE TABLE renbelix.horarios LIKE renbelix.copia_horarios")
+        Try
+            Dim elegido As Integer = -2
+            Dialogo(Function() F.Form1.AltaDeUsuarioToolStripMenuItem, "altausuario", Sub(fm) elegido = DirectCast(fm, altausuario).horarioALTA.SelectedIndex)
+            Assert.Equal(0, elegido)
+        Finally
+            Consulta("DROP TABLE renbelix.horarios")
+            Consulta("RENAME TABLE renbelix.copia_horarios TO renbelix.horarios")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ListaDeUsuariosModificaExportaYBorra()
         Dim cod = NuevoUsuario("Pedro", 0, "", 1, "dedo-pedro-" & Guid.NewGuid.ToString)
         Dim csv As String = Nothing
@@ -140,11 +154,14 @@ Public Class GestionTests
             Dim r = l.DataGrid1.Rows.Cast(Of DataGridViewRow).First(Function(x) CInt(x.Cells(0).Value) = cod).Index
             Llamar(l, "DataGrid1_CellClick1", l.DataGrid1, New DataGridViewCellEventArgs(0, r))
             Assert.Equal("Pedro", l.nombre.Text)
+            Assert.Equal(1, l.horario.SelectedIndex)
+            Assert.Equal(Data.ConnectionState.Closed, F.Form1.DBCon.State)
             Assert.False(l.nombre.Enabled)
             Pulsar(l.modi)
             l.nombre.Text = "Pedro Luis"
             l.telefono.Text = "600111222"
             Pulsar(l.guar)
+            Assert.Equal("1", Valor("SELECT horario FROM renbelix.usuarios WHERE id=@p0", cod))
             Pulsar(l.Button5)
             csv = Exportado()
             Assert.Equal(l.DataGrid1.RowCount + 1, File.ReadAllLines(csv).Length)
@@ -171,6 +188,7 @@ Public Class GestionTests
             Pulsar(d.Button1)
             d.descdepartamento.Text = desc
             Pulsar(d.Button1)
+            Llamar(d, "DataGrid2_CellContentDoubleClick", d.DataGrid2, New DataGridViewCellEventArgs(0, -1))
             Dim r = d.DataGrid2.Rows.Cast(Of DataGridViewRow).Single(Function(x) CInt(x.Cells(0).Value) = dep).Index
             Llamar(d, "DataGrid2_CellContentDoubleClick", d.DataGrid2, New DataGridViewCellEventArgs(0, r))
             Assert.Equal(desc, d.descdepartamenton.Text)
@@ -193,6 +211,7 @@ Public Class GestionTests
             s.descseccion.Text = "Caja"
             Pulsar(s.Button1)
             Assert.Equal({CStr(sec)}, s.DataGrid3.Rows.Cast(Of DataGridViewRow).Select(Function(x) CStr(x.Cells(0).Value)))
+            Llamar(s, "DataGrid3_CellContentDoubleClick", s.DataGrid3, New DataGridViewCellEventArgs(0, -1))
             Llamar(s, "DataGrid3_CellContentDoubleClick", s.DataGrid3, New DataGridViewCellEventArgs(0, 0))
             Assert.Equal(dep, s.depsecn.SelectedIndex)
             s.descseccionn.Text = "Caja central"
@@ -215,17 +234,36 @@ Public Class GestionTests
             n.hsal1_0.Text = "0800"
             Llamar(n, "hentr1_0_Validating", n.hentr1_0, New ComponentModel.CancelEventArgs)
             n.hsal1_0.Text = "1400"
+            ' the checks run when a box is left, on every day: a bad Wednesday entry, a Tuesday
+            ' exit before its entry on a day of one session, a Thursday second exit before its entry
+            n.hentr1_2.Text = "2500"
+            Llamar(n.hentr1_2, "OnValidating", New ComponentModel.CancelEventArgs)
+            n.hentr1_2.Text = "0000"
+            n.hentr1_1.Text = "0900"
+            n.hsal1_1.Text = "0800"
+            Llamar(n.hsal1_1, "OnValidating", New ComponentModel.CancelEventArgs)
+            n.hsal1_1.Text = "1300"
+            Llamar(n.hsal1_1, "OnValidating", New ComponentModel.CancelEventArgs)
+            n.hentr2_3.Text = "1600"
+            n.hsal2_3.Text = "1500"
+            Llamar(n.hsal2_3, "OnValidating", New ComponentModel.CancelEventArgs)
+            n.hentr2_3.Text = "0000"
+            n.hsal2_3.Text = "0000"
             n.hentr2_0.Text = "1600"
             n.hsal2_0.Text = "1900"
             n.labo_0.Checked = True
             Pulsar(n.Button1)
         End Sub))
-        Assert.Equal({"Hora Erronea", " Error , hora salida anterior a hora de entrada", "Nuevo horario guardado"}, avisos)
+        Dim antes = " Error , hora salida anterior a hora de entrada"
+        Assert.Equal({"Hora Erronea", antes, "Hora Erronea", antes, antes, "Nuevo horario guardado"}, avisos)
         Assert.Equal({"09:00", "14:00", "16:00", "19:00", "1", "0"}, Fila("SELECT lhe1, lhs1, lhe2, lhs2, ll, ml FROM renbelix.horarios WHERE id=@p0", id))
 
         avisos = Mensaje(Sub() Dialogo(Function() F.Form1.ListadoDeHorariosToolStripMenuItem, "listhorarios", Sub(fm)
             Dim h = DirectCast(fm, listhorarios)
             Pulsar(h.Button5)
+            h.snhorario.SelectedIndex = -1
+            Pulsar(h.Button5)
+            Assert.False(h.GroupBox2.Visible)
             h.snhorario.SelectedIndex = id
             Pulsar(h.Button5)
             Assert.Equal({"09:00", "19:00", "True"}, {h.hentr1_0.Text, h.hsal2_0.Text, CStr(h.labo_0.Checked)})
@@ -233,7 +271,7 @@ Public Class GestionTests
             h.labo_1.Checked = True
             Pulsar(h.Button2)
         End Sub))
-        Assert.Equal({"Por favor seleccione horario", "Cambios Guardados"}, avisos)
+        Assert.Equal({"Por favor seleccione horario", "Por favor seleccione horario", "Cambios Guardados"}, avisos)
         Assert.Equal({"20:00", "1"}, Fila("SELECT lhs2, ml FROM renbelix.horarios WHERE id=@p0", id))
     End Sub
 

@@ -129,6 +129,28 @@ Public Class HuellasTests
     End Sub
 
     <Fact>
+    Public Sub QuienNoEsAdministradorNoHeredaLaAdministracion()
+        Dim pepe = NuevoUsuario("Pepe hB", False, 10)
+        Try
+            Enrolar(pepe, "dedo pepe hB")
+            ConUsuario("Eva hB", True, 10, "dedo eva hB",
+                       Sub(id)
+                           ConDedo("dedo eva hB", Function() F1.Button1)
+                           EnUI(Sub() Assert.True(F1.GroupBox6.Visible))
+                           ConDedo("dedo pepe hB", Function() F1.FicharToolStripMenuItem)
+                           EnUI(Sub()
+                                    Assert.Equal("Pepe hB", F1.textcompro2.Text)
+                                    Assert.False(F1.GroupBox6.Visible)
+                                    Assert.False(F1.UsuariosToolStripMenuItem.Visible)
+                                    Pulsar(F1.Button2)
+                                End Sub)
+                       End Sub)
+        Finally
+            BorrarUsuario(pepe)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ConElLectorHamsterCadaToqueEntraUnaVez()
         ConUsuario("Leo hB", False, 10, "dedo leo hB",
                    Sub(id)

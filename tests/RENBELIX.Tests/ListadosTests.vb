@@ -106,6 +106,39 @@ Public Class ListadosTests
     End Sub
 
     <Fact>
+    Public Sub TotalesDeMasDe24HorasSeCuentanEnHoras()
+        ' two shifts and two incidences of Luis of 13 hours each, on two past days
+        Dim dias = {hoy.AddDays(-40), hoy.AddDays(-39)}
+        For Each d In dias
+            Consulta("INSERT INTO renbelix.fichajes (codusuario, usuario, fecha, hora, accion, es) VALUES (@p0, 'Luis hC', @p1, '06:00:00', 'Inicio Sesion', 'Entrada'), (@p0, 'Luis hC', @p1, '19:00:00', 'Fin sesion manual', 'Salida')", luis, d)
+            Consulta("INSERT INTO renbelix.incidencias (codusuario, usuario, fecha, hora_inicio, hora_final, incidencia, nombre_incidencia) VALUES (@p0, 'Luis hC', @p1, '06:00:00', '19:00:00', 3, 'Incidencia')", luis, d)
+        Next
+        Dim fechas = Sub(fm As Form, mc1 As MonthCalendar, mc2 As MonthCalendar)
+                         Llamar(fm, "MC1_DateChanged", mc1, New DateRangeEventArgs(dias(0), dias(0)))
+                         Llamar(fm, "MC2_DateChanged", mc2, New DateRangeEventArgs(dias(1), dias(1)))
+                     End Sub
+        Try
+            Dialogo(Function() F.Form1.ListadoDeFichajesEmparejadosToolStripMenuItem, "fichemp", Sub(fm)
+                Dim e = DirectCast(fm, fichemp)
+                fechas(e, e.MC1, e.MC2)
+                e.usuariosempa.SelectedIndex = luis
+                Pulsar(e.Button1)
+                Assert.Equal("Total Horas Trabajadas : 26:00:00", e.thoras.Text)
+            End Sub)
+            Dialogo(Function() F.Form1.ListadoDeIncidenciasToolStripMenuItem, "Listadoinci", Sub(fm)
+                Dim l = DirectCast(fm, Listadoinci)
+                fechas(l, l.MC1, l.MC2)
+                l.usuariosempa.SelectedIndex = luis
+                Pulsar(l.Button1)
+                Assert.Equal("Total Horas en Incidencias: 26:00:00", l.thoras.Text)
+            End Sub)
+        Finally
+            Consulta("DELETE FROM renbelix.fichajes WHERE fecha IN (@p0, @p1)", dias(0), dias(1))
+            Consulta("DELETE FROM renbelix.incidencias WHERE fecha IN (@p0, @p1)", dias(0), dias(1))
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub FichajesTotalesPorUsuario()
         Dialogo(Function() F.Form1.ListadoDeFichajesTotalesToolStripMenuItem, "fichtotal", Sub(fm)
             Dim t = DirectCast(fm, fichtotal)

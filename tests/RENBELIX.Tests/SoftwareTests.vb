@@ -62,6 +62,8 @@ Public Class SoftwareTests
                                                                 c.descdepartamento.Text = ""
                                                                 Pulsar(c.Button3)
                                                                 Dim fila = c.DataGrid2.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(0).Value) = 2).Index
+                                                                Llamar(c, "DataGrid2_CellClick", c.DataGrid2, New DataGridViewCellEventArgs(0, -1))
+                                                                Llamar(c, "DataGrid2_CellDoubleClick", c.DataGrid2, New DataGridViewCellEventArgs(0, c.DataGrid2.NewRowIndex))
                                                                 Llamar(c.DataGrid2, "OnCellClick", New DataGridViewCellEventArgs(0, fila))
                                                                 c.TextBox6.Text = "2"
                                                                 Pulsar(c.guardep)
@@ -115,6 +117,33 @@ Public Class SoftwareTests
                        Esperar(Function() Corriendo(n) = 0)
                        EnUI(Sub() Pulsar(F1.Button2))
                        Assert.Equal({"Inicio Sesion", "Inicio programa rbxhb" & n, "Fin programa rbxhb" & n & " exceso de tiempo", "Fin sesion manual"}, Fichajes(id))
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub VariasCopiasCuentanUnaVezYAcabanJuntasAlLimite()
+        Ranuras()
+        ConUsuario("Eva hB", False, 10, "dedo eva hB",
+                   Sub(id)
+                       ConDedo("dedo eva hB", Function() F1.Button1)
+                       For i = 1 To 2
+                           Process.Start(Path.Combine(carpetaProgramas, "rbxhb4"), "120")
+                       Next
+                       Esperar(Function() Corriendo(4) = 2)
+                       EnUI(Sub()
+                                F1.Timer10.Enabled = False
+                                For i = 1 To 10
+                                    Llamar(F1, "Timer10_Tick", F1, EventArgs.Empty)
+                                Next
+                                Assert.Equal("50", F1.ci4.Text)
+                                For i = 1 To 51
+                                    Llamar(F1, "Timer10_Tick", F1, EventArgs.Empty)
+                                Next
+                                F1.Timer10.Enabled = True
+                            End Sub)
+                       Esperar(Function() Corriendo(4) = 0)
+                       EnUI(Sub() Pulsar(F1.Button2))
+                       Assert.Equal(2, Fichajes(id).Count(Function(a) a = "Fin programa rbxhb4 exceso de tiempo"))
                    End Sub)
     End Sub
 
@@ -175,8 +204,9 @@ Public Class SoftwareTests
 
     <Fact>
     Public Sub ListaLasVentanasDelEscritorio()
+        ' only the watched program's window would be told in a message box
+        Assert.Empty(Mensaje(Sub() EnUI(Sub() Pulsar(F1.Button12))))
         EnUI(Sub()
-                 Pulsar(F1.Button12)
                  ' the title as GetWindowText leaves it in the 256-character buffer, up to its end mark
                  Assert.Contains(F1.Text & ChrW(0), F1.ComboBox1.Items.Cast(Of Object).Select(Function(x) CStr(x)))
              End Sub)

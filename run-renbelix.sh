@@ -5,8 +5,8 @@
 set -e
 top=$(cd "$(dirname "$0")" && pwd)
 bash "$top/.ci/start-db"
-exe="$top/001_RENBELIX/src/bin/Debug/net48/RENBELIX.exe"
-[ -f "$exe" ] || dotnet build "$top/001_RENBELIX/src/RENBELIX.vbproj" -v q
+exe="$top/RENBELIX/bin/Debug/net48/RENBELIX.exe"
+[ -f "$exe" ] || dotnet build "$top/RENBELIX/RENBELIX.vbproj" -v q
 mkdir -p "$top/work"
 cd "$top/work"
 export PATH="$top/stubs/cmd:$PATH"

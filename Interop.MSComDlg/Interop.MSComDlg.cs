@@ -22,40 +22,17 @@ namespace MSComDlg
 			this.m_dwCookie = 0;
 		}
 	}
-	internal sealed partial class ICommonDialogEvents_EventProvider : ICommonDialogEvents_Event, IDisposable
+	internal sealed class ICommonDialogEvents_EventProvider : ICommonDialogEvents_Event, IDisposable
 	{
 		private System.Runtime.InteropServices.ComTypes.IConnectionPointContainer m_ConnectionPointContainer;
 		private System.Collections.ArrayList m_aEventSinkHelpers;
 		private System.Runtime.InteropServices.ComTypes.IConnectionPoint m_ConnectionPoint;
 		private void Init()
 		{
-			System.Runtime.InteropServices.ComTypes.IConnectionPoint iconnectionPoint = null;
-			// Guid(byte[]) needs exactly 16 bytes and throws otherwise. The first three fields are
-			// read little-endian, so the bytes do not appear in the same order as in the string
-			// form.
-			Guid guid = new Guid(new byte[]
-			{
-				135,
-				60,
-				4,
-				249,
-				242,
-				246,
-				26,
-				16,
-				163,
-				201,
-				8,
-				0,
-				43,
-				47,
-				73,
-				251
-			});
+			Guid guid = typeof(ICommonDialogEvents).GUID;
 			// The constructor never calls Init, so the connection point and the sink list stay
 			// null until Init has run.
-			this.m_ConnectionPointContainer.FindConnectionPoint(ref guid, out iconnectionPoint);
-			this.m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)iconnectionPoint;
+			this.m_ConnectionPointContainer.FindConnectionPoint(ref guid, out this.m_ConnectionPoint);
 			this.m_aEventSinkHelpers = new System.Collections.ArrayList();
 		}
 		public ICommonDialogEvents_EventProvider(object RCWObj)

@@ -478,7 +478,7 @@ Partial Public Class Form1
         Dim id As String
         Dim puntos As String
 
-        puntos = NSDK.NDSK_GetHuella
+        puntos = NSDK.NSDK_GetHuella
 
         id = UserIdentify(puntos)
 
@@ -563,7 +563,7 @@ Partial Public Class Form1
 
         Dim id As String
         Dim puntos As String
-        puntos = NSDK.NDSK_GetHuella
+        puntos = NSDK.NSDK_GetHuella
 
         id = UserIdentify(puntos)
 

@@ -484,7 +484,7 @@ Partial Public Class Form1
                 textcompro.Text = ""
 
                 accion.Text = "Inicio Sesion"
-                Dim x As String = NSDK.NDSK_GetHuella()
+                Dim x As String = NSDK.NSDK_GetHuella()
 
                 Dim UserName As String = UserIdentify(x)
 

@@ -65,14 +65,14 @@ Partial Public Class Form1
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         textcompro.Text = ""
         Dim sUserFIR As String
-        sUserFIR = NDSK_GetHuella()
+        sUserFIR = NSDK_GetHuella()
 
         ' Identify a user with scanning
         Call UserIdentify(sUserFIR)
     End Sub
     Function UserIdentify(ByVal sUserFIR As String) As String
 
-        Dim userID As String = NDSK_IdentifyUser(sUserFIR, 5)
+        Dim userID As String = NSDK_IdentifyUser(sUserFIR, 5)
         Dim rlogin As IDataReader
         Dim datauser As MySqlCommand
 

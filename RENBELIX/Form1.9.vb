@@ -81,7 +81,7 @@ Partial Public Class Form1
         tipo = "Comprobacion"
         Dim StrHuella As String
         Dim StrId As String
-        StrHuella = NSDK.NDSK_GetHuella()
+        StrHuella = NSDK.NSDK_GetHuella()
         StrId = UserIdentify(StrHuella)
     End Sub
 
@@ -404,7 +404,7 @@ Partial Public Class Form1
         tipo = "Fichaje"
         Dim StrHuella As String
         Dim StrId As String
-        StrHuella = NSDK.NDSK_GetHuella()
+        StrHuella = NSDK.NSDK_GetHuella()
         StrId = UserIdentify(StrHuella)
     End Sub
     Private Sub ToolStripStatusLabel1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripStatusLabel1.Click
@@ -456,7 +456,7 @@ Partial Public Class Form1
         tipo = "Incidencia"
         Dim StrHuella As String
         Dim StrId As String
-        StrHuella = NSDK.NDSK_GetHuella()
+        StrHuella = NSDK.NSDK_GetHuella()
         StrId = UserIdentify(StrHuella)
     End Sub
     Private Sub ListadoDeFichaesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListadoDeFichaesToolStripMenuItem.Click

@@ -117,7 +117,7 @@ Module NSDK
         ' Duplicate check: the new template is first searched at security level 5, and any match
         ' means the finger already belongs to a user, so it is not added. Returns 0 when added, 1
         ' on an SDK add error and 2 on a duplicate.
-        iTestID = NDSK_IdentifyUser(sUserFIR, 5)
+        iTestID = NSDK_IdentifyUser(sUserFIR, 5)
 
         If iTestID = "" Then
 
@@ -195,13 +195,13 @@ Module NSDK
     ''' Returns the matched user ID as text. Returns "" when the template is empty or the search
     ''' reports an error. iSecurity arrives as a String and is converted with CInt.
     ''' </summary>
-    Function NDSK_IdentifyUser(ByVal sUserFIR As String, ByVal iSecurity As String) As String
+    Function NSDK_IdentifyUser(ByVal sUserFIR As String, ByVal iSecurity As String) As String
 
         ' variables ---------------------------------------------------------------------------------
 
         ' program -----------------------------------------------------------------------------------
 
-        NDSK_IdentifyUser = ""
+        NSDK_IdentifyUser = ""
 
         If sUserFIR <> "" Then
 
@@ -215,7 +215,7 @@ Module NSDK
 
             Else
 
-                NDSK_IdentifyUser = CStr(objNSearch.UserID)
+                NSDK_IdentifyUser = CStr(objNSearch.UserID)
 
             End If
 
@@ -223,7 +223,7 @@ Module NSDK
 
     End Function
 
-    Function NDSK_BioMaxFP2NSearchFP(ByVal sUserFP As String, ByRef sUserFIR As String) As Byte
+    Function NSDK_BioMaxFP2NSearchFP(ByVal sUserFP As String, ByRef sUserFIR As String) As Byte
 
         ' variables ---------------------------------------------------------------------------------
 
@@ -232,7 +232,7 @@ Module NSDK
 
         ' program -----------------------------------------------------------------------------------
 
-        NDSK_BioMaxFP2NSearchFP = 0
+        NSDK_BioMaxFP2NSearchFP = 0
 
         param_1 = Len(sUserFP)
         ' Template length chooses the value passed to Import: 800 hex characters (400 bytes) gives
@@ -242,10 +242,10 @@ Module NSDK
         ElseIf param_1 = 808 Then
             param_x = 7
         Else
-            NDSK_BioMaxFP2NSearchFP = 1
+            NSDK_BioMaxFP2NSearchFP = 1
         End If
 
-        If NDSK_BioMaxFP2NSearchFP = 0 Then
+        If NSDK_BioMaxFP2NSearchFP = 0 Then
             Dim intVal As Integer
             Dim c() As Byte
             'Parse data
@@ -266,7 +266,7 @@ Module NSDK
             ' Returns 2 when the SDK import fails.
             If objFPData.ErrorCode <> 0 Then
                 MsgBox("Import Function Failed ! - " & objFPData.ErrorDescription & " [" & objFPData.ErrorCode & "]")
-                NDSK_BioMaxFP2NSearchFP = 2
+                NSDK_BioMaxFP2NSearchFP = 2
             Else
                 sUserFIR = objFPData.TextEncodeFIR
             End If
@@ -292,8 +292,8 @@ Module NSDK
 
     End Function
 
-    Function NDSK_GetHuella() As String
-        NDSK_GetHuella = ""
+    Function NSDK_GetHuella() As String
+        NSDK_GetHuella = ""
 
         objDevice.Open(CLng(255))
 
@@ -306,10 +306,10 @@ Module NSDK
             MsgBox(objExtraction.ErrorDescription & " [" & objExtraction.ErrorCode & "]")
         Else
 
-            NDSK_GetHuella = objExtraction.TextEncodeFIR
+            NSDK_GetHuella = objExtraction.TextEncodeFIR
         End If
     End Function
-    Function NDSK_GetHuellaHV(ByRef vMinutiae1 As Integer, ByRef vMinutiae2 As Integer) As Byte
+    Function NSDK_GetHuellaHV(ByRef vMinutiae1 As Integer, ByRef vMinutiae2 As Integer) As Byte
         ' variables --------------------------------------------
 
         Dim my_FIR_Enroll As String
@@ -317,7 +317,7 @@ Module NSDK
 
         ' program -----------------------------------------------------------------------------------
 
-        NDSK_GetHuellaHV = 0
+        NSDK_GetHuellaHV = 0
 
         objDevice.Open(CLng(255))
 
@@ -341,7 +341,7 @@ Module NSDK
 
 
         Else
-            NDSK_GetHuellaHV = 1
+            NSDK_GetHuellaHV = 1
         End If
     End Function
 

@@ -83,8 +83,6 @@ Public Class AdministracionTests
         Return New encriptador().DesEncriptarCadena(File.ReadAllText(Path.Combine(carpeta, Config & nombre)))
     End Function
 
-    ' --- issue 3 ---
-
     <Fact>
     Public Sub RegistroRechazaPruebaYSerieIncompletasYSerieErronea()
         Dim vistos As New List(Of Boolean)
@@ -176,8 +174,6 @@ Public Class AdministracionTests
         Assert.Equal({"Error de Conexion.", "Identificacion Erronea"}, Mensajes.Skip(n))
         Assert.Equal(1, Consulta("SELECT 1 FROM information_schema.tables WHERE table_schema = 'renbelix' AND table_name = 'usuarios'").Rows.Count)
     End Sub
-
-    ' --- issue 8 ---
 
     <Fact>
     Public Sub CodigosSeGuardanBloqueanYDesbloquean()

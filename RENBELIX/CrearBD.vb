@@ -785,17 +785,17 @@ Public Class CrearBD
         End If
 
         Dim cadena As String
-        Dim HOLA As FileStream
-        Dim CHAO As StreamWriter
+        Dim myFile As FileStream
+        Dim myWriter As StreamWriter
         ' The file holds only the string returned by EncriptarCadena, with no newline. Whatever
         ' reads pass.dp back has to use the same encriptador.
         cadena = encrypt.EncriptarCadena(My.Settings.password)
-        HOLA = System.IO.File.Open(ruta, FileMode.OpenOrCreate, FileAccess.Write)
-        CHAO = New StreamWriter(HOLA)
-        CHAO.Write(cadena)
+        myFile = System.IO.File.Open(ruta, FileMode.OpenOrCreate, FileAccess.Write)
+        myWriter = New StreamWriter(myFile)
+        myWriter.Write(cadena)
         ' Closing the StreamWriter flushes it and also closes the FileStream it wraps, so the file
         ' is released before the next one is written.
-        CHAO.Close()
+        myWriter.Close()
         ' Same delete-then-write sequence as for pass.dp, this time for the server name from
         ' My.Settings.servidor.
         ruta = "c:\infoRENBELIX\configuracion\server.dp"
@@ -806,13 +806,13 @@ Public Class CrearBD
             End Try
         End If
         Dim cadena1 As String
-        Dim HOLA1 As FileStream
-        Dim CHAO1 As StreamWriter
+        Dim myFile1 As FileStream
+        Dim myWriter1 As StreamWriter
         cadena1 = encrypt.EncriptarCadena(My.Settings.servidor)
-        HOLA1 = System.IO.File.Open(ruta, FileMode.OpenOrCreate, FileAccess.Write)
-        CHAO1 = New StreamWriter(HOLA1)
-        CHAO1.Write(cadena1)
-        CHAO1.Close()
+        myFile1 = System.IO.File.Open(ruta, FileMode.OpenOrCreate, FileAccess.Write)
+        myWriter1 = New StreamWriter(myFile1)
+        myWriter1.Write(cadena1)
+        myWriter1.Close()
         ' Same sequence again, storing the shared fingerprint folder typed in the rut box.
         ruta = "c:\infoRENBELIX\configuracion\rut_h.dp"
         If (File.Exists(ruta) = True) Then
@@ -822,13 +822,13 @@ Public Class CrearBD
             End Try
         End If
         Dim cadena2 As String
-        Dim HOLA2 As FileStream
-        Dim CHAO2 As StreamWriter
+        Dim myFile2 As FileStream
+        Dim myWriter2 As StreamWriter
         cadena2 = encrypt.EncriptarCadena(My.Settings.rut_huellas)
-        HOLA2 = System.IO.File.Open(ruta, FileMode.OpenOrCreate, FileAccess.Write)
-        CHAO2 = New StreamWriter(HOLA2)
-        CHAO2.Write(cadena2)
-        CHAO2.Close()
+        myFile2 = System.IO.File.Open(ruta, FileMode.OpenOrCreate, FileAccess.Write)
+        myWriter2 = New StreamWriter(myFile2)
+        myWriter2.Write(cadena2)
+        myWriter2.Close()
         ' The message box blocks until the user accepts it. The restart only starts after that.
         MsgBox("Proceso Finalizado, es preciso reiniciar el equipo")
         ' The -r -f -t 00 options ask Windows to restart at once and force running applications

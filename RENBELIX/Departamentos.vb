@@ -1,10 +1,10 @@
 Public Class departamentos
 
-    Private Sub TextBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles descdepartamento.TextChanged
+    Private Sub descdepartamento_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles descdepartamento.TextChanged
 
     End Sub
 
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles coddepartamento.TextChanged
+    Private Sub coddepartamento_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles coddepartamento.TextChanged
 
     End Sub
 

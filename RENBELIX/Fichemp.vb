@@ -8,13 +8,13 @@ Imports System.Security.Cryptography
 
 Public Class fichemp
 
-    Private Sub fechalistados1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles fechalistadosemp1.Click
+    Private Sub fechalistadosemp1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles fechalistadosemp1.Click
 
         MC1.Visible = True
 
     End Sub
 
-    Private Sub fechalistados1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles fechalistadosemp1.KeyPress
+    Private Sub fechalistadosemp1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles fechalistadosemp1.KeyPress
 
         ' Replacing the typed character with Chr(0) drops it, so this box can't be typed into and
         ' its text comes only from MC1 in the fixed format set below.
@@ -22,24 +22,24 @@ Public Class fichemp
 
     End Sub
 
-    Private Sub fechalistados1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fechalistadosemp1.TextChanged
+    Private Sub fechalistadosemp1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fechalistadosemp1.TextChanged
 
     End Sub
 
-    Private Sub fechalistados2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles fechalistadosemp2.Click
+    Private Sub fechalistadosemp2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles fechalistadosemp2.Click
 
         MC2.Visible = True
 
     End Sub
 
-    Private Sub fechalistados2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles fechalistadosemp2.KeyPress
+    Private Sub fechalistadosemp2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles fechalistadosemp2.KeyPress
 
         ' As with the start date, typing is dropped and only MC2 fills this box.
         e.KeyChar = Chr(0)
 
     End Sub
 
-    Private Sub fechalistados2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fechalistadosemp2.TextChanged
+    Private Sub fechalistadosemp2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fechalistadosemp2.TextChanged
 
     End Sub
 

@@ -101,27 +101,23 @@ Module NSDK
 
         ' variables ---------------------------------------------------------------------------------
 
-        Dim lDataBaseID As Long
-
         ' program -----------------------------------------------------------------------------------
 
         NSDK_AddFIR = 0
 
 
-        lDataBaseID = CLng(iUserID)
-
         'Se Controla si esta Duplicada la Huella
 
-        Dim iTestID As String
+        Dim sTestID As String
 
         ' Duplicate check: the new template is first searched at security level 5, and any match
         ' means the finger already belongs to a user, so it is not added. Returns 0 when added, 1
         ' on an SDK add error and 2 on a duplicate.
-        iTestID = NSDK_IdentifyUser(sUserFIR, 5)
+        sTestID = NSDK_IdentifyUser(sUserFIR, 5)
 
-        If iTestID = "" Then
+        If sTestID = "" Then
 
-            objNSearch.AddFIR(sUserFIR, CInt(lDataBaseID))
+            objNSearch.AddFIR(sUserFIR, iUserID)
 
             If objNSearch.ErrorCode <> 0 Then
                 MsgBox(objNSearch.ErrorDescription & " [" & CStr(objNSearch.ErrorCode) & "]")
@@ -193,9 +189,9 @@ Module NSDK
     End Function
     ''' <summary>
     ''' Returns the matched user ID as text. Returns "" when the template is empty or the search
-    ''' reports an error. iSecurity arrives as a String and is converted with CInt.
+    ''' reports an error. sSecurity arrives as a String and is converted with CInt.
     ''' </summary>
-    Function NSDK_IdentifyUser(ByVal sUserFIR As String, ByVal iSecurity As String) As String
+    Function NSDK_IdentifyUser(ByVal sUserFIR As String, ByVal sSecurity As String) As String
 
         ' variables ---------------------------------------------------------------------------------
 
@@ -205,7 +201,7 @@ Module NSDK
 
         If sUserFIR <> "" Then
 
-            objNSearch.IdentifyUser(sUserFIR, CInt(iSecurity))
+            objNSearch.IdentifyUser(sUserFIR, CInt(sSecurity))
 
 
             If objNSearch.ErrorCode <> 0 Then
@@ -227,19 +223,19 @@ Module NSDK
 
         ' variables ---------------------------------------------------------------------------------
 
-        Dim param_1 As Integer
+        Dim iLenFP As Integer
         Dim param_x As Long
 
         ' program -----------------------------------------------------------------------------------
 
         NSDK_BioMaxFP2NSearchFP = 0
 
-        param_1 = Len(sUserFP)
+        iLenFP = Len(sUserFP)
         ' Template length chooses the value passed to Import: 800 hex characters (400 bytes) gives
         ' 5 and 808 (404 bytes) gives 7. Any other length returns 1 without importing.
-        If param_1 = 800 Then
+        If iLenFP = 800 Then
             param_x = 5
-        ElseIf param_1 = 808 Then
+        ElseIf iLenFP = 808 Then
             param_x = 7
         Else
             NSDK_BioMaxFP2NSearchFP = 1
@@ -261,7 +257,7 @@ Module NSDK
             Go_Back = True
             Dim param_3 As Long
             param_3 = 0
-            objFPData.Import(CInt(Go_Back), CLng(param_3), 2, CInt(param_x), CInt(DLen), D, Type.Missing)
+            objFPData.Import(CInt(Go_Back), param_3, 2, CInt(param_x), CInt(DLen), D, Type.Missing)
 
             ' Returns 2 when the SDK import fails.
             If objFPData.ErrorCode <> 0 Then

@@ -39,7 +39,6 @@ Public Class Nhorario
     ''' focus still leaves the box.
     ''' </summary>
     Private Sub hentr1_0_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hentr1_0.Validating
-        Dim t As Integer
 
         ' IsDate rejects hours or minutes out of range, so "25:00" or "10:75" warns while "00:00"
         ' passes. With Form1.idioma other than 0 or 1, no message is shown.
@@ -77,7 +76,6 @@ Public Class Nhorario
     ''' Same checks as hentr1_0_Validating, for Tuesday.
     ''' </summary>
     Private Sub hentr1_1_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hentr1_1.Validating
-        Dim t As Integer
 
         If IsDate(hentr1_1.Text) = False Then
             Select Case Form1.idioma
@@ -103,7 +101,6 @@ Public Class Nhorario
     ''' Same checks as hentr1_0_Validating, for Wednesday.
     ''' </summary>
     Private Sub hentr1_2_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hentr1_2.Validating
-        Dim t As Integer
 
         If IsDate(hentr1_2.Text) = False Then
             Select Case Form1.idioma
@@ -129,7 +126,6 @@ Public Class Nhorario
     ''' Same checks as hentr1_0_Validating, for Thursday.
     ''' </summary>
     Private Sub hentr1_3_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hentr1_3.Validating
-        Dim t As Integer
 
         If IsDate(hentr1_3.Text) = False Then
             Select Case Form1.idioma
@@ -156,7 +152,6 @@ Public Class Nhorario
     ''' Same checks as hentr1_0_Validating, for Friday.
     ''' </summary>
     Private Sub hentr1_4_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hentr1_4.Validating
-        Dim t As Integer
 
         If IsDate(hentr1_4.Text) = False Then
             Select Case Form1.idioma
@@ -183,7 +178,6 @@ Public Class Nhorario
     ''' Same checks as hentr1_0_Validating, for Saturday.
     ''' </summary>
     Private Sub hentr1_5_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hentr1_5.Validating
-        Dim t As Integer
 
         If IsDate(hentr1_5.Text) = False Then
             Select Case Form1.idioma
@@ -210,7 +204,6 @@ Public Class Nhorario
     ''' Same checks as hentr1_0_Validating, for Sunday.
     ''' </summary>
     Private Sub hentr1_6_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hentr1_6.Validating
-        Dim t As Integer
 
         If IsDate(hentr1_6.Text) = False Then
             Select Case Form1.idioma
@@ -238,7 +231,6 @@ Public Class Nhorario
     ''' second-session entry that must follow it. It warns only and never cancels.
     ''' </summary>
     Private Sub hsal1_0_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hsal1_0.Validating
-        Dim t As Integer
 
         If IsDate(hsal1_0.Text) = False Then
             Select Case Form1.idioma
@@ -275,7 +267,6 @@ Public Class Nhorario
     ''' Same checks as hsal1_0_Validating, for Tuesday.
     ''' </summary>
     Private Sub hsal1_1_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hsal1_1.Validating
-        Dim t As Integer
 
         If IsDate(hsal1_1.Text) = False Then
             Select Case Form1.idioma
@@ -309,7 +300,6 @@ Public Class Nhorario
     ''' Same checks as hsal1_0_Validating, for Wednesday.
     ''' </summary>
     Private Sub hsal1_2_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hsal1_2.Validating
-        Dim t As Integer
 
         If IsDate(hsal1_2.Text) = False Then
             Select Case Form1.idioma
@@ -342,7 +332,6 @@ Public Class Nhorario
     ''' Same checks as hsal1_0_Validating, for Saturday.
     ''' </summary>
     Private Sub hsal1_5_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hsal1_5.Validating
-        Dim t As Integer
 
         If IsDate(hsal1_5.Text) = False Then
             Select Case Form1.idioma
@@ -375,7 +364,6 @@ Public Class Nhorario
     ''' Same checks as hsal1_0_Validating, for Friday.
     ''' </summary>
     Private Sub hsal1_4_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hsal1_4.Validating
-        Dim t As Integer
 
         If IsDate(hsal1_4.Text) = False Then
             Select Case Form1.idioma
@@ -406,7 +394,6 @@ Public Class Nhorario
     ''' Same checks as hsal1_0_Validating, for Thursday.
     ''' </summary>
     Private Sub hsal1_3_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hsal1_3.Validating
-        Dim t As Integer
 
         If IsDate(hsal1_3.Text) = False Then
             Select Case Form1.idioma
@@ -443,7 +430,6 @@ Public Class Nhorario
     ''' Same checks as hsal1_0_Validating, for Sunday.
     ''' </summary>
     Private Sub hsal1_6_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hsal1_6.Validating
-        Dim t As Integer
 
         If IsDate(hsal1_6.Text) = False Then
             Select Case Form1.idioma
@@ -481,7 +467,6 @@ Public Class Nhorario
     ''' past "00:00". Its relation to the first-session exit is checked from hsal1_0 instead.
     ''' </summary>
     Private Sub hentr2_0_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hentr2_0.Validating
-        Dim t As Integer
 
         If IsDate(hentr2_0.Text) = False Then
             Select Case Form1.idioma
@@ -508,7 +493,6 @@ Public Class Nhorario
     End Sub
 
     Private Sub hentr2_1_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hentr2_1.Validating
-        Dim t As Integer
 
         If IsDate(hentr2_1.Text) = False Then
             Select Case Form1.idioma
@@ -533,7 +517,6 @@ Public Class Nhorario
     End Sub
 
     Private Sub hentr2_2_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hentr2_2.Validating
-        Dim t As Integer
 
         If IsDate(hentr2_2.Text) = False Then
             Select Case Form1.idioma
@@ -558,7 +541,6 @@ Public Class Nhorario
     End Sub
 
     Private Sub hentr2_3_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hentr2_3.Validating
-        Dim t As Integer
 
         If IsDate(hentr2_3.Text) = False Then
             Select Case Form1.idioma
@@ -583,7 +565,6 @@ Public Class Nhorario
     End Sub
 
     Private Sub hentr2_4_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hentr2_4.Validating
-        Dim t As Integer
 
         If IsDate(hentr2_4.Text) = False Then
             Select Case Form1.idioma
@@ -608,7 +589,6 @@ Public Class Nhorario
     End Sub
 
     Private Sub hentr2_5_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hentr2_5.Validating
-        Dim t As Integer
 
         If IsDate(hentr2_5.Text) = False Then
             Select Case Form1.idioma
@@ -633,7 +613,6 @@ Public Class Nhorario
     End Sub
 
     Private Sub hentr2_6_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hentr2_6.Validating
-        Dim t As Integer
 
         If IsDate(hentr2_6.Text) = False Then
             Select Case Form1.idioma
@@ -663,7 +642,6 @@ Public Class Nhorario
     ''' "00:00" &lt; "08:00".
     ''' </summary>
     Private Sub hsal2_0_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hsal2_0.Validating
-        Dim t As Integer
 
         If IsDate(hsal2_0.Text) = False Then
             Select Case Form1.idioma
@@ -688,7 +666,6 @@ Public Class Nhorario
     ''' Same checks as hsal2_0_Validating, for Tuesday.
     ''' </summary>
     Private Sub hsal2_1_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hsal2_1.Validating
-        Dim t As Integer
 
         If IsDate(hsal2_1.Text) = False Then
             Select Case Form1.idioma
@@ -712,7 +689,6 @@ Public Class Nhorario
     ''' Same checks as hsal2_0_Validating, for Wednesday.
     ''' </summary>
     Private Sub hsal2_2_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hsal2_2.Validating
-        Dim t As Integer
 
         If IsDate(hsal2_2.Text) = False Then
             Select Case Form1.idioma
@@ -732,7 +708,6 @@ Public Class Nhorario
     ''' Same checks as hsal2_0_Validating, for Thursday.
     ''' </summary>
     Private Sub hsal2_3_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hsal2_3.Validating
-        Dim t As Integer
 
         If IsDate(hsal2_3.Text) = False Then
             Select Case Form1.idioma
@@ -752,7 +727,6 @@ Public Class Nhorario
     ''' Same checks as hsal2_0_Validating, for Friday.
     ''' </summary>
     Private Sub hsal2_4_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hsal2_4.Validating
-        Dim t As Integer
 
         If IsDate(hsal2_4.Text) = False Then
             Select Case Form1.idioma
@@ -772,7 +746,6 @@ Public Class Nhorario
     ''' Same checks as hsal2_0_Validating, for Saturday.
     ''' </summary>
     Private Sub hsal2_5_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hsal2_5.Validating
-        Dim t As Integer
 
         If IsDate(hsal2_5.Text) = False Then
             Select Case Form1.idioma
@@ -792,7 +765,6 @@ Public Class Nhorario
     ''' Same checks as hsal2_0_Validating, for Sunday.
     ''' </summary>
     Private Sub hsal2_6_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles hsal2_6.Validating
-        Dim t As Integer
 
         If IsDate(hsal2_6.Text) = False Then
             Select Case Form1.idioma

@@ -32,10 +32,10 @@ Public Class confisoftware
     ''' loaded twice.
     ''' </summary>
     Private Sub DataGrid2_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGrid2.CellClick
-        Dim str3 As String
+        Dim ruta As String
         ' The column header row (-1) and the empty new row at the bottom hold no record.
         If e.RowIndex < 0 OrElse Me.DataGrid2.Rows(e.RowIndex).IsNewRow Then Exit Sub
-        Dim row As Object = Me.DataGrid2.Rows(e.RowIndex).Cells(0).Value
+        Dim ID As Object = Me.DataGrid2.Rows(e.RowIndex).Cells(0).Value
         ' The shared connection is closed first so that Open always starts from a closed state.
         If Form1.DBCon IsNot Nothing Then
             Form1.DBCon.Close()
@@ -47,7 +47,7 @@ Public Class confisoftware
         DBcomand.Connection = Form1.DBCon
         DBcomand.CommandText = "SELECT * FROM `confisoftware` WHERE `ID`=@id;"
         ' Str puts a leading space before positive numbers, so an ID of 5 is sent as " 5".
-        DBcomand.Parameters.AddWithValue("@id", Str(row))
+        DBcomand.Parameters.AddWithValue("@id", Str(ID))
         DBcomand.CommandType = CommandType.Text
 
         Try
@@ -61,13 +61,13 @@ Public Class confisoftware
 
                 Try
                     coddepartamenton.Text = reader("ID")
-                    str3 = reader("ruta")
+                    ruta = reader("ruta")
                     ' The stored path encodes "\" as "=" and "/" as "|"; these two replacements
                     ' restore it for display, e.g. "C:=Apps=x.exe" becomes "C:\Apps\x.exe".
-                    str3 = Replace(str3, "=", "\")
-                    str3 = Replace(str3, "|", "/")
+                    ruta = Replace(ruta, "=", "\")
+                    ruta = Replace(ruta, "|", "/")
 
-                    TextBox2.Text = str3
+                    TextBox2.Text = ruta
                     descdepartamenton.Text = reader("nombre")
 
                     ' Process name and minutes are read in their own Try, so a NULL or absent
@@ -103,10 +103,10 @@ Public Class confisoftware
     End Sub
 
     Private Sub DataGrid2_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGrid2.CellContentClick
-        Dim str3 As String
+        Dim ruta As String
         ' The column header row (-1) and the empty new row at the bottom hold no record.
         If e.RowIndex < 0 OrElse Me.DataGrid2.Rows(e.RowIndex).IsNewRow Then Exit Sub
-        Dim row As Object = Me.DataGrid2.Rows(e.RowIndex).Cells(0).Value
+        Dim ID As Object = Me.DataGrid2.Rows(e.RowIndex).Cells(0).Value
         If Form1.DBCon IsNot Nothing Then
             Form1.DBCon.Close()
         End If
@@ -116,7 +116,7 @@ Public Class confisoftware
 
         DBcomand.Connection = Form1.DBCon
         DBcomand.CommandText = "SELECT * FROM `confisoftware` WHERE `ID`=@id;"
-        DBcomand.Parameters.AddWithValue("@id", Str(row))
+        DBcomand.Parameters.AddWithValue("@id", Str(ID))
         DBcomand.CommandType = CommandType.Text
         Try
 
@@ -127,11 +127,11 @@ Public Class confisoftware
 
                 Try
                     coddepartamenton.Text = reader("ID")
-                    str3 = reader("ruta")
-                    str3 = Replace(str3, "=", "\")
-                    str3 = Replace(str3, "|", "/")
+                    ruta = reader("ruta")
+                    ruta = Replace(ruta, "=", "\")
+                    ruta = Replace(ruta, "|", "/")
 
-                    TextBox2.Text = str3
+                    TextBox2.Text = ruta
                     descdepartamenton.Text = reader("nombre")
 
                     Try
@@ -195,15 +195,15 @@ Public Class confisoftware
         Form1.Show()
     End Sub
 
-    Private Sub confiterminal_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub confisoftware_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 
     Private Sub DataGrid2_CellContentDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGrid2.CellContentDoubleClick
-        Dim str2 As String
+        Dim ruta As String
         ' The column header row (-1) and the empty new row at the bottom hold no record.
         If e.RowIndex < 0 OrElse Me.DataGrid2.Rows(e.RowIndex).IsNewRow Then Exit Sub
-        Dim row As Object = Me.DataGrid2.Rows(e.RowIndex).Cells(0).Value
+        Dim ID As Object = Me.DataGrid2.Rows(e.RowIndex).Cells(0).Value
         If Form1.DBCon IsNot Nothing Then
             Form1.DBCon.Close()
         End If
@@ -213,7 +213,7 @@ Public Class confisoftware
 
         DBcomand.Connection = Form1.DBCon
         DBcomand.CommandText = "SELECT * FROM `confisoftware` WHERE `ID`=@id;"
-        DBcomand.Parameters.AddWithValue("@id", Str(row))
+        DBcomand.Parameters.AddWithValue("@id", Str(ID))
         DBcomand.CommandType = CommandType.Text
         Try
 
@@ -224,11 +224,11 @@ Public Class confisoftware
 
                 Try
                     coddepartamenton.Text = reader("ID")
-                    str2 = reader("ruta")
-                    str2 = Replace(str2, "=", "\")
-                    str2 = Replace(str2, "|", "/")
+                    ruta = reader("ruta")
+                    ruta = Replace(ruta, "=", "\")
+                    ruta = Replace(ruta, "|", "/")
 
-                    TextBox2.Text = str2
+                    TextBox2.Text = ruta
                     descdepartamenton.Text = reader("nombre")
 
                     Try
@@ -259,10 +259,10 @@ Public Class confisoftware
     End Sub
 
     Private Sub DataGrid2_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGrid2.CellDoubleClick
-        Dim str2 As String
+        Dim ruta As String
         ' The column header row (-1) and the empty new row at the bottom hold no record.
         If e.RowIndex < 0 OrElse Me.DataGrid2.Rows(e.RowIndex).IsNewRow Then Exit Sub
-        Dim row As Object = Me.DataGrid2.Rows(e.RowIndex).Cells(0).Value
+        Dim ID As Object = Me.DataGrid2.Rows(e.RowIndex).Cells(0).Value
         If Form1.DBCon IsNot Nothing Then
             Form1.DBCon.Close()
         End If
@@ -272,7 +272,7 @@ Public Class confisoftware
 
         DBcomand.Connection = Form1.DBCon
         DBcomand.CommandText = "SELECT * FROM `confisoftware` WHERE `ID`=@id;"
-        DBcomand.Parameters.AddWithValue("@id", Str(row))
+        DBcomand.Parameters.AddWithValue("@id", Str(ID))
         DBcomand.CommandType = CommandType.Text
         Try
 
@@ -283,11 +283,11 @@ Public Class confisoftware
 
                 Try
                     coddepartamenton.Text = reader("ID")
-                    str2 = reader("ruta")
-                    str2 = Replace(str2, "=", "\")
-                    str2 = Replace(str2, "|", "/")
+                    ruta = reader("ruta")
+                    ruta = Replace(ruta, "=", "\")
+                    ruta = Replace(ruta, "|", "/")
 
-                    TextBox2.Text = str2
+                    TextBox2.Text = ruta
                     descdepartamenton.Text = reader("nombre")
 
                     Try

@@ -8,11 +8,11 @@ Public Class listfich
 
     End Sub
 
-    Private Sub TextBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fechalistados1.Click
+    Private Sub fechalistados1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fechalistados1.Click
         MC1.Visible = True
     End Sub
 
-    Private Sub TextBox1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles fechalistados1.KeyPress
+    Private Sub fechalistados1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles fechalistados1.KeyPress
         ' Typed characters are swallowed, so the date text only ever comes from the calendar.
         e.KeyChar = Chr(0)
     End Sub
@@ -21,7 +21,7 @@ Public Class listfich
 
     End Sub
 
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fechalistados1.TextChanged
+    Private Sub fechalistados1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fechalistados1.TextChanged
 
     End Sub
 
@@ -48,7 +48,7 @@ Public Class listfich
         e.KeyChar = Chr(0)
     End Sub
 
-    Private Sub TextBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fechalistados2.TextChanged
+    Private Sub fechalistados2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fechalistados2.TextChanged
 
     End Sub
 
@@ -85,9 +85,7 @@ Public Class listfich
     End Sub
 
     Private Sub listfich_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        Dim idioma As Integer = Form1.idioma
-
-        Select Case idioma
+        Select Case Form1.idioma
             Case 0
 
         End Select

@@ -116,7 +116,7 @@ Public Class listusu
             Form1.DBCon.Open()
             ' The fingerprint store entry below is removed whatever row count the DELETE reports,
             ' including 0.
-            Dim RowsAffected As Integer = com.ExecuteNonQuery()
+            com.ExecuteNonQuery()
 
             ' The order is database row first, then the fingerprint entry, then saving the store.
             ' CInt throws on non-numeric cod.Text after the row is already gone.

@@ -48,17 +48,17 @@ Public Class secciones
     End Sub
 
     Private Sub DataGrid3_CellContentDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGrid3.CellContentDoubleClick
-        Dim bah As Object
+        Dim ID As Object
         ' The column header row (-1) and the empty new row at the bottom hold no record.
         If e.RowIndex < 0 OrElse DataGrid3.Rows(e.RowIndex).IsNewRow Then Exit Sub
-        bah = DataGrid3.Rows(e.RowIndex).Cells(0).Value
+        ID = DataGrid3.Rows(e.RowIndex).Cells(0).Value
         ' Closing first lets Open succeed even when a previous Exit Sub left the connection open.
         If Form1.DBCon Is Nothing = False Then Form1.DBCon.Close()
         Form1.DBCon.Open()
         Dim DBCmd As New MySqlCommand
         DBCmd.Connection = Form1.DBCon
         DBCmd.CommandText = "SELECT * FROM `secciones` WHERE `ID`=@id;"
-        DBCmd.Parameters.AddWithValue("@id", Str(bah))
+        DBCmd.Parameters.AddWithValue("@id", Str(ID))
 
         DBCmd.CommandType = CommandType.Text
         Dim DBReader As IDataReader
@@ -92,11 +92,11 @@ Public Class secciones
     End Sub
 
 
-    Private Sub ComboBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles depsecn.KeyPress
+    Private Sub depsecn_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles depsecn.KeyPress
         e.KeyChar = Chr(0)
     End Sub
 
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles depsecn.SelectedIndexChanged
+    Private Sub depsecn_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles depsecn.SelectedIndexChanged
 
     End Sub
 

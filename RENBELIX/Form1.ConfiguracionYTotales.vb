@@ -25,7 +25,7 @@ Partial Public Class Form1
                 If GetParent(hwnd) = 0 Then
                     ' Only top level windows of interest.
 
-                    fStyle = (GetWindow(hwnd, 4) = 0)
+                    fStyle = (GetWindow(hwnd, GW_OWNER) = 0)
                     x = GetWindowInteger(hwnd, GWL_EXSTYLE)
                     ' Rules for what is displayed in the combo box here
                     If ((((x And WS_EX_TOOLWINDOW) = 0) And fStyle) Or ((x And WS_EX_APPWINDOW) And Not fStyle)) Then

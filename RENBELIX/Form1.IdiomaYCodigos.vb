@@ -717,11 +717,11 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Grabar_Registro(RAMA_REGISTRO, CInt("1"))
+        Grabar_Registro(RAMA_REGISTRO, 1)
     End Sub
 
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Grabar_Registro(RAMA_REGISTRO, CInt("0"))
+        Grabar_Registro(RAMA_REGISTRO, 0)
     End Sub
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -83,6 +83,7 @@ Partial Public Class Form1
         Dim StrId As String
         StrHuella = NSDK.NSDK_GetHuella()
         StrId = UserIdentify(StrHuella)
+        tipo = "Fichaje"
     End Sub
 
     Private Sub Label2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -452,12 +453,13 @@ Partial Public Class Form1
     Public Sub regincidencia()
         textcompro.Text = ""
         ' With tipo "Incidencia" anotar_fichaje skips the fichajes insert and opens or closes an
-        ' incident of type inci instead.
+        ' incident of type inci instead; tipo goes back to "Fichaje" so later entries are punches.
         tipo = "Incidencia"
         Dim StrHuella As String
         Dim StrId As String
         StrHuella = NSDK.NSDK_GetHuella()
         StrId = UserIdentify(StrHuella)
+        tipo = "Fichaje"
     End Sub
     Private Sub ListadoDeFichaesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListadoDeFichaesToolStripMenuItem.Click
         llenarusuarios()

@@ -558,10 +558,10 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' The update panel shows when revisar_Actualizacion finds a newer version; a click shows
-    ''' what it put in Actualizacion.
+    ''' The update panel shows when revisar_Actualizacion finds a newer version; a click on it,
+    ''' its text or its picture shows what it put in Actualizacion.
     ''' </summary>
-    Private Sub P_Act_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles P_Act.Click
+    Private Sub P_Act_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles P_Act.Click, Label30.Click, PictureBox13.Click
         Actualizacion.ShowDialog()
     End Sub
 

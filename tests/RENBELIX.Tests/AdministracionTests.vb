@@ -288,7 +288,7 @@ Public Class AdministracionTests
                                               vistos.Add(DirectCast(a, Actualizacion).soft.Text & " " & DirectCast(a, Actualizacion).ver.Text)
                                               a.Close()
                                           End Sub)
-                 Pulsar(f.P_Act)
+                 Pulsar(f.Label30)
              End Sub)
         Assert.Equal({"1.15.05 1.18b", "True", "RENBELIX 1.16.01"}, vistos)
     End Sub

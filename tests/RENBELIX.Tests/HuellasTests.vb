@@ -74,8 +74,9 @@ Public Module AyudaHuellas
         Finally
             Dedo(Nothing)
             BorrarUsuario(id)
-            ' its id comes back for the next user: its fichajes go with it
+            ' its id comes back for the next user: its fichajes and incidences go with it
             Consulta("DELETE FROM renbelix.fichajes WHERE id > @p0", desde)
+            Consulta("DELETE FROM renbelix.incidencias WHERE codusuario = @p0", id)
         End Try
     End Sub
 
@@ -119,19 +120,16 @@ Public Class HuellasTests
                                 Assert.Equal("600", F1.seg_ses.Text)
                             End Sub)
                        ' an incidence opened and closed in the session leaves the sign-out a punch
-                       Dim antes = GestionTests.Valor("SELECT IFNULL(MAX(id), 0) FROM renbelix.incidencias")
                        ListadosTests.Incidencia("dedo ana hB", 1)
                        ListadosTests.Incidencia("dedo ana hB", 1)
                        EnUI(Sub() Pulsar(F1.Button2))
-                       Dim incidencias = Consulta("SELECT id FROM renbelix.incidencias WHERE codusuario = @p0 AND id > @p1", id, antes).Rows.Count
-                       Consulta("DELETE FROM renbelix.incidencias WHERE id > @p0", antes)
                        EnUI(Sub()
                                 Assert.Equal("----", F1.textcompro.Text)
                                 Assert.False(F1.Timer7.Enabled)
                                 Assert.False(F1.UsuariosToolStripMenuItem.Visible)
                             End Sub)
                        Assert.Equal({"Inicio Sesion", "Fin sesion manual"}, Fichajes(id))
-                       Assert.Equal(1, incidencias)
+                       Assert.Equal("1", GestionTests.Valor("SELECT COUNT(*) FROM renbelix.incidencias WHERE codusuario = @p0", id))
                    End Sub)
     End Sub
 
